@@ -1,0 +1,60 @@
+Partial Class HyokaInputf031
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tlpPnlQ010 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ010 As System.Windows.Forms.Label
+    Friend WithEvents pnlQ010 As System.Windows.Forms.Panel
+    Friend WithEvents optQ010_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ010_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question010Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pnlQ020 As System.Windows.Forms.Panel
+    Friend WithEvents tlpPnlQ020 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ020 As System.Windows.Forms.Label
+    Friend WithEvents pnlQ030 As System.Windows.Forms.Panel
+    Friend WithEvents tlpPnlQ030 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ030 As System.Windows.Forms.Label
+    Friend WithEvents pnlQ040 As System.Windows.Forms.Panel
+    Friend WithEvents pnlQ050 As System.Windows.Forms.Panel
+    Friend WithEvents pnlQ060 As System.Windows.Forms.Panel
+    Friend WithEvents pnlQ070 As System.Windows.Forms.Panel
+    Friend WithEvents pnlQ080 As System.Windows.Forms.Panel
+    Friend WithEvents pnlQ090 As System.Windows.Forms.Panel
+    Friend WithEvents pnlQ100 As System.Windows.Forms.Panel
+    Friend WithEvents pnlQ110 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ040 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ010 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ020 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ030 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ050 As System.Windows.Forms.Panel
+    Friend WithEvents Section060Panel As System.Windows.Forms.Panel
+    Friend WithEvents Section070Panel As System.Windows.Forms.Panel
+    Friend WithEvents Section080Panel As System.Windows.Forms.Panel
+    Friend WithEvents Section090Panel As System.Windows.Forms.Panel
+    Friend WithEvents Section100Panel As System.Windows.Forms.Panel
+    Friend WithEvents Section110Panel As System.Windows.Forms.Panel
+    Friend WithEvents Section000Panel As System.Windows.Forms.Panel
+
+    Friend WithEvents Question020Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ020_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ020_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ010_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ010_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ020_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ020_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question030Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ030_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ030_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ030_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ030_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ040 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ040 As System.Windows.Forms.Label
+    Friend WithEvents Question040Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ040_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ040_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ040_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ040_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ050 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ050 As System.Windows.Forms.Label
+    Friend WithEvents Question050Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ050_2 As System.Windows.Forms.RadioButton
+End Class

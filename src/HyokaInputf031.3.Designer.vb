@@ -1,0 +1,49 @@
+Partial Class HyokaInputf031
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents optQ050_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ050_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ050_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question060OuterPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Question060Label As System.Windows.Forms.Label
+    Friend WithEvents Question060Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ060_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ060_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ060_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ060_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question070OuterPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Question070Label As System.Windows.Forms.Label
+    Friend WithEvents Question070Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ070_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ070_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ070_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ070_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question080OuterPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Question080Label As System.Windows.Forms.Label
+    Friend WithEvents Question080Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ080_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ080_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ080_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ080_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question090OuterPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Question090Label As System.Windows.Forms.Label
+    Friend WithEvents Question090Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ090_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ090_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ090_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ090_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question100OuterPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Question100Label As System.Windows.Forms.Label
+    Friend WithEvents Question100Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ100_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ100_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ100_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ100_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Question110OuterPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Question110Label As System.Windows.Forms.Label
+    Friend WithEvents Question110Layout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ110_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ110_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ110_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ110_1 As System.Windows.Forms.RadioButton
+End Class

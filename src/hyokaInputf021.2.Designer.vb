@@ -1,0 +1,51 @@
+Partial Class HyokaInputf021
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents optQ040_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ040_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ050 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ050 As System.Windows.Forms.Label
+    Friend WithEvents QuestionPanel050 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ050_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ050_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ050_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ050_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ060 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ060 As System.Windows.Forms.Label
+    Friend WithEvents QuestionPanel060 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ060_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ060_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ060_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ060_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ070 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ070 As System.Windows.Forms.Label
+    Friend WithEvents QuestionPanel070 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ070_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ070_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ070_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ070_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ080 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ080 As System.Windows.Forms.Label
+    Friend WithEvents QuestionPanel080 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ080_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ080_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ080_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ080_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ090 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ090 As System.Windows.Forms.Label
+    Friend WithEvents QuestionPanel090 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ090_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ090_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ090_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ090_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ100 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ100 As System.Windows.Forms.Label
+    Friend WithEvents QuestionPanel100 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents optQ100_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ100_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ100_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents optQ100_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpPnlQ110 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblQ110 As System.Windows.Forms.Label
+    Friend WithEvents QuestionPanel110 As System.Windows.Forms.TableLayoutPanel
+End Class
