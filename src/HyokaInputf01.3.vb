@@ -39,10 +39,6 @@ Partial Public Class HyokaInputf01
     ' プロパティー定義
     '------------------------------------------------------------------------------------------------------------------------
 
-    Public Property pChosaYmd As Date
-    Public Property pChosaNen As Integer
-    Public Property pKanjaId As String
-    Public Property pEdaNo As Integer
 
     '------------------------------------------------------------------------------------------------------------------------
     ' フォーム変数定義

@@ -58,7 +58,19 @@ Partial Public Class HyokaInputf011
     ''' The page holds its own ComInputHandler reference, and nothing outside the class can reach or
     ''' replace it.
     ''' </summary>
-    Private _comInput As ComInputHandler
+    Private _comInput As New ComInputHandler
+
+    'ユーザーコントロールのキー処理内容
+    Private Enum enmCtrlTreatment
+        ctKeyDown = 1   '前の質問へ
+        ctKeyUp = 2     '次の質問へ
+    End Enum
+
+    'キー入力の戻り値
+    Private Enum KEY_INPUT_RET
+        enmBT = 1       '前へ
+        enmNT = 2       '次へ
+    End Enum
 
     ''' <summary>
     ''' The main screen subscribes to these three events. In VB, RaiseEvent with no subscriber does

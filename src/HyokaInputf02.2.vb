@@ -81,4 +81,14 @@ Partial Public Class HyokaInputf02
         End Set
     End Property
 #End Region
+
+    '起動開始
+    Public Function pufnc_Start() As Boolean
+        Return True
+    End Function
+
+    '終了
+    Public Sub pusub_End()
+
+    End Sub
 End Class

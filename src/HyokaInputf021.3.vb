@@ -94,9 +94,9 @@ Partial Public Class HyokaInputf021
     ''' <param name="sender">발생 Object</param>
     ''' <param name="e">이벤트</param>
     ''' <remarks></remarks>
-    Private Sub k_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles pnlKaiQ010.GotFocus, KaiQuestion020Panel.GotFocus, pnlKaiQ030.GotFocus, _
-        pnlKaiQ040.GotFocus, pnlKaiQ050.GotFocus, pnlKaiQ060.GotFocus, pnlKaiQ070.GotFocus, pnlKaiQ080.GotFocus, pnlKaiQ090.GotFocus, pnlKaiQ100.GotFocus, _
-        pnlKaiQ110.GotFocus, pnlKaiQ120.GotFocus, pnlKaiQ130.GotFocus, pnlKaiQ140.GotFocus, pnlKaiQ150.GotFocus, pnlKaiQ000.GotFocus
+    Private Sub k_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles KaiQuestion010Panel.GotFocus, KaiQuestion020Panel.GotFocus, KaiQuestion030Panel.GotFocus, _
+        KaiQuestion040Panel.GotFocus, KaiQuestion050Panel.GotFocus, KaiQuestion060Panel.GotFocus, KaiQuestion070Panel.GotFocus, KaiQuestion080Panel.GotFocus, KaiQuestion090Panel.GotFocus, KaiQuestion100Panel.GotFocus, _
+        KaiQuestion110Panel.GotFocus, KaiQuestion120Panel.GotFocus, AnswerPanelQ130.GotFocus, AnswerPanelQ140.GotFocus, KaiQuestion150Panel.GotFocus, AnswerPanelQ000.GotFocus
 
         ' Cuts 4 characters starting at index 6, so it depends on the pnlKaiQnnn naming. For
         ' example, pnlKaiQ010 gives "Q010" and pnlKaiQ000 gives "Q000". A handled control whose

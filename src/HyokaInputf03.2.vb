@@ -528,6 +528,60 @@ Partial Public Class HyokaInputf03
 
     End Sub
 
+    Public Property pJiShori() As String
+        Get
+            Return pvsJiShori
+        End Get
+        Set(value As String)
+            pvsJiShori = value
+        End Set
+    End Property
+
+    Public Property pShoriMode() As String
+        Get
+            Return pvsShoriMode
+        End Get
+        Set(value As String)
+            pvsShoriMode = value
+        End Set
+    End Property
+
+    Public Property pChosaYmd() As Date
+        Get
+            Return pvoChosaYmd
+        End Get
+        Set(value As Date)
+            pvoChosaYmd = value
+        End Set
+    End Property
+
+    Public Property pChosaNen() As Integer
+        Get
+            Return pviChosaNen
+        End Get
+        Set(value As Integer)
+            pviChosaNen = value
+        End Set
+    End Property
+
+    Public Property pKanjaId() As String
+        Get
+            Return pvsKanjaId
+        End Get
+        Set(value As String)
+            pvsKanjaId = value
+        End Set
+    End Property
+
+    Public Property BranchNo() As Integer
+        Get
+            Return _branchNo
+        End Get
+        Set(value As Integer)
+            _branchNo = value
+        End Set
+    End Property
+
     ' *********************************************************************************
     '     機能　： コンポーネント初期処理
     '     関数名： Private Sub pvsub_Load

@@ -39,6 +39,30 @@ Partial Public Class HyokaInputf03
     Private Const PVS_FAI As String = "FAI"
     Private Const SelectDataKind As String = "SDL"  '一覧
 
+    'ファンクションキーの処理内容
+    Private Enum eufncFctrlTreat
+        eufncFctrlShiftTab = 0
+        eufncFctrlEnter = 1
+        eufncFctrlTab = 2
+    End Enum
+
+    '入力制御グループ
+    Private Enum eInputCtrlGrp
+        eCtrlInput = 10
+        eCtrlDetlInput = 20
+    End Enum
+
+    '使用可否制御グループ
+    Private Enum eEnaCtrlGrp
+        eEnaCtrl_tlbButton = 10
+        eEnaCtrl_KensuCtrl = 20
+        eEnaCtrl_kenKey = 21
+        eEnaCtrl_kenKeytilityp = 22
+        eEnaCtrl_Kaihen = 30
+        eEnaCtrl_Hihen_useDetl = 31
+        eEnaCtrl_HihenData = 40
+    End Enum
+
     ''' <summary>
     ''' Field initializers like these run before the body of Sub New, so these helper objects exist
     ''' before InitializeComponent builds the controls.

@@ -74,7 +74,7 @@ Partial Public Class HyokaInputf031
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub k_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles Section000Panel.GotFocus, pnlKaiQ010.GotFocus, pnlKaiQ020.GotFocus, pnlKaiQ030.GotFocus, pnlKaiQ040.GotFocus, pnlKaiQ050.GotFocus, _
-                                            Section060Panel.GotFocus, Section070Panel.GotFocus, Section080Panel.GotFocus, pnlKaiQ090.GotFocus, pnlKaiQ100.GotFocus, pnlKaiQ110.GotFocus
+                                            Section060Panel.GotFocus, Section070Panel.GotFocus, Section080Panel.GotFocus, Section090Panel.GotFocus, Section100Panel.GotFocus, Section110Panel.GotFocus
 
         ' Panels take the key from characters 6 to 9, so "pnlKaiQ010" gives "Q010", the same form
         ' the option buttons report. A panel name shorter than 10 characters makes Substring

@@ -305,7 +305,7 @@ Partial Public Class HyokaOutputf01
                 End If
             Case 5
                 'CSV保存
-                If CsvSave() = False Then
+                If pvfnc_CsvSave() = False Then
                 End If
         End Select
 

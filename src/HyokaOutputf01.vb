@@ -96,6 +96,17 @@ Partial Public Class HyokaOutputf01
     Private Const PVI_WERR As Integer = 2
     Private Const PVI_IERR As Integer = 3
 
+    'キー
+    Private Enum KeysW
+        Enter = Keys.Enter
+    End Enum
+
+    'ファンクションキーの処理内容
+    Private Enum KeyReturn
+        JGoBack = 1     'Shift+Tab
+        JGoNext = 2     'Tab
+    End Enum
+
     'MDBファイル名
     Private Const PVS_MDB_FILE_NM As String = "..\Mdb\Data.Mdb"
 

@@ -19,6 +19,10 @@ Public Class KanjaSelf01
     Const PVI_WERR As Integer = 2                                               '２：項目間エラー
     Const PVI_IERR As Integer = 3                                               '３：致命的エラー
 
+    Const PVI_CF_RET As Integer = 0                                             'Enter
+    Const PVI_CF_ESC As Integer = 1                                             'Shift+Tab
+    Const PVI_CF_DOWN As Integer = 2                                            'Tab
+
     ''' <summary>
     ''' This is a relative path. It is passed unchanged to pufnc_DBOpen, which decides how it is
     ''' resolved.
