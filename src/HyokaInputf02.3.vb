@@ -7,7 +7,328 @@ Imports ShogaiHyoka.MainLogic.HyokaInputf02Const
 Partial Public Class HyokaInputf02
     Inherits System.Windows.Forms.Form
 
+#Region "プライベート関数（画面制御）"
+
+    '********************************************************************************
+    '*  [機能]  起動時処理
+    '*  [引数]  なし
+    '*  [戻値]  なし
+    '*  [備考]  照会で開かれた時は、終了（戻る）ボタンだけを表示する
+    '********************************************************************************
+    Private Sub pvsub_Load()
+        pvoComInp.pusub_FormInit(Me)
+        lblShori.Visible = False
+        If pvsShoriMode = PVS_MENU_SEL Then
+            For viIdx As Integer = PVI_MENU_SP1 To PVI_MENU_EXE
+                tbaMenu.Buttons.Item(viIdx).Visible = False
+            Next
+            tbaMenu.Buttons.Item(PVI_MENU_END).Text = "戻る"
+            cmdKanjaIdSel.Visible = False
+            cmdKanjaStart.Visible = False
+            lblKanjaStart.Visible = False
+        Else
+            tbaMenu.Buttons.Item(PVI_MENU_SEL).Visible = False
+            tbaMenu.Buttons.Item(PVI_MENU_SP3).Visible = False
+        End If
+        Cursor.Current = Cursors.Default
+    End Sub
+
+    '********************************************************************************
+    '*  [機能]  アクティブ時処理（初回のみ）
+    '*  [引数]  なし
+    '*  [戻値]  なし
+    '*  [備考]  引継いだ処理モードとキー（調査年、患者ＩＤ、枝番）で画面を開く。
+    '*          新規・変更はまず変更で読み、データがなければ同じキーで新規登録とする。
+    '*          キーが使えない時は処理モードを消して新規の初期状態にする。
+    '********************************************************************************
+    Private Sub pvsub_Activated()
+        If pvyFirstSw <> 0 Then
+            Exit Sub
+        End If
+        pvyFirstSw = 1
+
+        Select Case pvsShoriMode
+            Case PVS_MENU_SEL
+                pvsub_ToolMenu(PVI_MENU_SEL)
+                uctChosaNen.Text = pviChosaNen.ToString
+                uctKanjaId.Text = pvsKanjaId
+                pvfnc_KanjaIdChk()
+                BranchNoInput.Text = CStr(pviEdaNo)
+                pvfnc_EdaNoChk()
+
+            Case PVS_MENU_ADD, PVS_MENU_UPD
+                pvsub_ToolMenu(PVI_MENU_UPD)
+                uctChosaNen.Text = pviChosaNen.ToString
+                uctKanjaId.Text = pvsKanjaId
+                If Not pvfnc_KanjaIdChk() Then
+                    pvsShoriMode = ""
+                    pvsub_ToolMenu(PVI_MENU_ADD)
+                    Exit Sub
+                End If
+                BranchNoInput.Text = CStr(pviEdaNo)
+                If Not pvfnc_EdaNoChk() Then
+                    pvsub_ToolMenu(PVI_MENU_ADD)
+                    ucdChosaYmd.ucDate = pvoChosaYmd
+                    uctChosaNen.Text = CStr(DatePart(DateInterval.Year, ucdChosaYmd.ucDateTimeValue))
+                    uctKanjaId.Text = pvsKanjaId
+                    BranchNoInput.Text = CStr(pviEdaNo)
+                    ' 新規では、患者ＩＤが使えないかそのキーのデータが既にある時は開始しない
+                    If Not pvfnc_KanjaIdChk() OrElse pvfnc_EdaNoChk() Then
+                        pvsShoriMode = ""
+                        pvsub_ToolMenu(PVI_MENU_ADD)
+                        Exit Sub
+                    End If
+                End If
+
+            Case PVS_MENU_DEL
+                pvsub_ToolMenu(PVI_MENU_DEL)
+                uctChosaNen.Text = pviChosaNen.ToString
+                uctKanjaId.Text = pvsKanjaId
+                BranchNoInput.Text = CStr(pviEdaNo)
+                If Not pvfnc_KanjaIdChk() OrElse Not pvfnc_EdaNoChk() Then
+                    pvsShoriMode = ""
+                    pvsub_ToolMenu(PVI_MENU_ADD)
+                    Exit Sub
+                End If
+
+            Case Else
+                pvsub_ToolMenu(PVI_MENU_ADD)
+                Exit Sub
+        End Select
+
+        pvsub_InputCtrl(20)
+        With Me.ucHyokaInputf021
+            .AnswerPanelQ000.Focus()
+            pvsQNext = "cmdQ010"
+            CType(.Controls.Item("pnlKai" & pvsQNext.Substring(3, 4)), Panel).Focus()
+        End With
+        ' 新規・変更は病名から入力、照会・削除はツールバーへ
+        If pvfnc_SelSwGet() = SEL_ADD OrElse pvfnc_SelSwGet() = SEL_UPD Then
+            uctByomei.Focus()
+            uctByomei.SelectAll()
+        Else
+            tbaMenu.Focus()
+        End If
+    End Sub
+
+    '********************************************************************************
+    '*  [機能]  ツールメニュー処理
+    '*  [引数]  ByVal piIndex As Integer          ボタン位置（PVI_MENU_*）
+    '*  [戻値]  なし
+    '*  [備考]
+    '********************************************************************************
+    Private Sub pvsub_ToolMenu(ByVal piIndex As Integer)
+        Select Case piIndex
+            Case PVI_MENU_END
+                ' 照会以外は確認してから閉じる。メニューが次の画面を開かないよう自動処理モードを消す
+                If pvsShoriMode = PVS_MENU_SEL OrElse _
+                   MsgBox("処理を終了します。よろしいですか？", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "確認メッセージ") = MsgBoxResult.Yes Then
+                    pvsJiShori = ""
+                    Me.Close()
+                End If
+
+            Case PVI_MENU_ADD, PVI_MENU_UPD, PVI_MENU_DEL, PVI_MENU_SEL
+                pvoComInp.pusub_ToolBarSet(piIndex, tbaMenu)
+                pvoComInp.pusub_FormClear(Me, Me.Name)
+                pvsub_InitDisp()
+                pvsub_InputCtrl(10)
+                Select Case piIndex
+                    Case PVI_MENU_ADD
+                        tbaMenu.Buttons.Item(PVI_MENU_EXE).Text = "保存"
+                        lblShori.Text = "登録処理"
+                    Case PVI_MENU_UPD
+                        tbaMenu.Buttons.Item(PVI_MENU_EXE).Text = "保存"
+                        lblShori.Text = "変更処理"
+                    Case PVI_MENU_DEL
+                        tbaMenu.Buttons.Item(PVI_MENU_EXE).Text = "削除"
+                        lblShori.Text = "削除処理"
+                    Case PVI_MENU_SEL
+                        tbaMenu.Buttons.Item(PVI_MENU_EXE).Visible = False
+                        lblShori.Text = "照会処理"
+                End Select
+                lblShori.Visible = True
+                If piIndex = PVI_MENU_ADD Then
+                    ' 新規は本日を調査年月日とし、調査年はその年
+                    ucdChosaYmd.ucDate = Now()
+                    uctChosaNen.Text = CStr(DatePart(DateInterval.Year, ucdChosaYmd.ucDateTimeValue))
+                    uctKanjaId.Focus()
+                    uctKanjaId.SelectAll()
+                Else
+                    uctChosaNen.Focus()
+                    uctChosaNen.SelectAll()
+                End If
+
+            Case PVI_MENU_CLR, PVI_MENU_EXE
+                If piIndex = PVI_MENU_EXE Then
+                    ' 削除は回答チェックをしない
+                    If pvfnc_SelSwGet() <> SEL_DEL AndAlso Not pvfnc_ExecuteChk() Then
+                        Exit Sub
+                    End If
+                    Cursor.Current = Cursors.WaitCursor
+                    If Not pvfnc_Execute() Then
+                        Cursor.Current = Cursors.Default
+                        Exit Sub
+                    End If
+                    Cursor.Current = Cursors.Default
+                Else
+                    tbaMenu.Buttons.Item(PVI_MENU_EXE).Visible = True
+                End If
+                If pvfnc_SelSwGet() = SEL_ADD Then
+                    ' 新規では調査年月日と調査年を残して続けて入力できるようにする
+                    ucdChosaYmd.Tag = ""
+                    uctChosaNen.Tag = ""
+                    pvoComInp.pusub_FormClear(Me, Me.Name)
+                    ucdChosaYmd.Tag = "CL"
+                    uctChosaNen.Tag = "CL"
+                Else
+                    pvoComInp.pusub_FormClear(Me, Me.Name)
+                End If
+                pvsub_InitDisp()
+                pvsub_InputCtrl(10)
+                pvsShoriMode = ""
+                If pvfnc_SelSwGet() = SEL_ADD Then
+                    uctKanjaId.Focus()
+                    uctKanjaId.SelectAll()
+                Else
+                    uctChosaNen.Focus()
+                    uctChosaNen.SelectAll()
+                End If
+        End Select
+    End Sub
+
+#End Region
+
 #Region "プライベート関数（キー内部制御）"
+
+    '********************************************************************************
+    '*  [機能]  ツールバーのEnter、Tab処理
+    '*  [引数]  ByVal piKeyValue As Integer       キー値
+    '*          ByVal pbShift As Boolean          SHIFTキー状態 (Ｔｒｕｅ：押されている、Ｆａｌｓｅ：押されていない)
+    '*  [戻値]  なし
+    '*  [備考]  次は入力できる調査年月日、調査年、病名の順に探す
+    '********************************************************************************
+    Private Sub pvsub_tbaMenu_KeyDown( _
+                        ByVal piKeyValue As Integer, _
+                        ByVal pbShift As Boolean _
+                    )
+        Select Case pvoComInp.pufnc_FctrlTreatGet(Me, piKeyValue, pbShift)
+            Case enmFctrlTreat.ShiftTab
+                If Not ucdChosaYmd.ReadOnly Then
+                    ucdChosaYmd.Focus()
+                    ucdChosaYmd.SelectAll()
+                ElseIf Not uctChosaNen.ReadOnly Then
+                    uctChosaNen.Focus()
+                    uctChosaNen.SelectAll()
+                Else
+                    uctByomei.Focus()
+                    uctByomei.SelectAll()
+                End If
+
+            Case enmFctrlTreat.Tab
+                tbaMenu.Focus()
+
+            Case Else
+        End Select
+
+    End Sub
+
+    '********************************************************************************
+    '*  [機能]  照会モード以外のEnter、Tab処理 調査年月日
+    '*  [引数]  ByVal piKeyValue As Integer       キー値
+    '*          ByVal pbShift As Boolean          SHIFTキー状態 (Ｔｒｕｅ：押されている、Ｆａｌｓｅ：押されていない)
+    '*  [戻値]  なし
+    '*  [備考]  EnterはTabを送り、その移動の時だけ日付をチェックする
+    '********************************************************************************
+    Private Sub pvsub_ucdChosaYmd_KeyDown( _
+                        ByVal piKeyValue As Integer, _
+                        ByVal pbShift As Boolean _
+                    )
+        Select Case pvoComInp.pufnc_FctrlTreatGet(Me, piKeyValue, pbShift)
+            Case enmFctrlTreat.Enter
+                pvbEnterKey = True
+                SendKeys.Send("{TAB}")
+
+            Case enmFctrlTreat.ShiftTab
+                If pvbEnterKey Then
+                    pvbEnterKey = False
+                    If Not ucdChosaYmd.ReadOnly AndAlso Not pvfnc_ChosaYmdChk() Then
+                        Exit Sub
+                    End If
+                End If
+                If pvfnc_SelSwGet() = SEL_ADD Then
+                    ' 患者ＩＤへ
+                    uctKanjaId.Focus()
+                    uctKanjaId.SelectAll()
+                Else
+                    ' 調査年へ
+                    uctChosaNen.Focus()
+                    uctChosaNen.SelectAll()
+                End If
+
+            Case enmFctrlTreat.Tab
+                tbaMenu.Focus()
+
+            Case Else
+        End Select
+
+    End Sub
+
+    '********************************************************************************
+    '*  [機能]  照会モード以外のEnter、Tab処理 調査年
+    '*  [引数]  ByVal piKeyValue As Integer       キー値
+    '*          ByVal pbShift As Boolean          SHIFTキー状態 (Ｔｒｕｅ：押されている、Ｆａｌｓｅ：押されていない)
+    '*  [戻値]  なし
+    '*  [備考]
+    '********************************************************************************
+    Private Sub pvsub_uctChosaNen_KeyDown( _
+                        ByVal piKeyValue As Integer, _
+                        ByVal pbShift As Boolean _
+                    )
+        Select Case pvoComInp.pufnc_FctrlTreatGet(Me, piKeyValue, pbShift)
+            Case enmFctrlTreat.Enter
+                If pvfnc_SelSwGet() = SEL_ADD Then
+                    If Not uctKanjaId.ReadOnly Then
+                        ' 患者ＩＤへ
+                        uctKanjaId.Focus()
+                        uctKanjaId.SelectAll()
+                    Else
+                        ' 病名へ
+                        uctByomei.Focus()
+                        uctByomei.SelectAll()
+                    End If
+                Else
+                    ' 入力できる調査年はチェックしてから患者ＩＤへ
+                    If Not uctChosaNen.ReadOnly AndAlso Not pvfnc_ChosaNenChk() Then
+                        Exit Sub
+                    End If
+                    uctKanjaId.Focus()
+                    uctKanjaId.SelectAll()
+                End If
+
+            Case enmFctrlTreat.ShiftTab
+                If Not uctKanjaId.ReadOnly Then
+                    ' 患者ＩＤへ
+                    uctKanjaId.Focus()
+                    uctKanjaId.SelectAll()
+                Else
+                    ' 病名へ
+                    uctByomei.Focus()
+                    uctByomei.SelectAll()
+                End If
+
+            Case enmFctrlTreat.Tab
+                If pvfnc_SelSwGet() = SEL_ADD Then
+                    ' 調査年月日へ
+                    ucdChosaYmd.Focus()
+                    ucdChosaYmd.SelectAll()
+                Else
+                    tbaMenu.Focus()
+                End If
+
+            Case Else
+        End Select
+
+    End Sub
 
     '********************************************************************************
     '*  [機能]  照会モード以外のEnter、Tab処理 患者ＩＤ
