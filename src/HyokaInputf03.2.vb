@@ -12,7 +12,7 @@ Partial Public Class HyokaInputf03
     '     機能説明：
     '     備考　：
     ' ************************************************************************************************
-    Private Sub optQ_GetFocus(ByVal psQnm As String)
+    Private Sub optQ_GetFocus(ByVal psQnm As String) Handles ucHyokaInputf031.puEvtGetFocus
         'ポジションの色付け処理用
         lblQ010.BackColor = SystemColors.Window
         ' All eleven labels are reset first, so at most one question is highlighted after each
@@ -38,6 +38,51 @@ Partial Public Class HyokaInputf03
             ' value of pvsQNext in place.
             pvsQNext = "cmd" & psQnm
         End If
+
+    End Sub
+
+    ' *********************************************************************************
+    '     機能　： 設問の回答変更（点数表示と小計・合計の再計算）
+    '     関数名： Sub optQ_CheckedChanged
+    '     引数　： psQnm : 設問（Q010～Q110）, psPoint : 回答の点数
+    '     戻り値： なし
+    '     機能説明： 小計は P1=Q010～Q040, P2=Q050～Q060, P3=Q070～Q080, P4=Q090～Q100, P5=Q110
+    '     備考　： 空欄の点数は 0 として数える
+    ' *********************************************************************************
+    Private Sub optQ_CheckedChanged(ByVal psQnm As String, ByVal psPoint As String) Handles ucHyokaInputf031.puEvtCheckedChanged
+
+        optQ_GetFocus(psQnm)
+        tlpQPoint.Controls("lbl" & psQnm).Text = psPoint
+
+        lblP1.Text = Val(lblQ010.Text) + Val(lblQ020.Text) + Val(lblQ030.Text) + Val(lblQ040.Text)
+        lblP2.Text = Val(lblQ050.Text) + Val(lblQ060.Text)
+        lblP3.Text = Val(lblQ070.Text) + Val(lblQ080.Text)
+        lblP4.Text = Val(lblQ090.Text) + Val(lblQ100.Text)
+        lblP5.Text = Val(lblQ110.Text)
+        lblPG.Text = Val(lblP1.Text) + Val(lblP2.Text) + Val(lblP3.Text) + Val(lblP4.Text) + Val(lblP5.Text)
+
+    End Sub
+
+    ' *********************************************************************************
+    '     機能　： 設問からのキー（Q010 の Shift+Tab、Q110 の Enter）
+    '     関数名： Sub optQ_KeyDown
+    '     引数　： piKeyValue : キーコード, pbShift : 修飾キー
+    '     戻り値： なし
+    '     機能説明： Shift+Tab は障害名へ、Enter は病名へフォーカス移動
+    '     備考　：
+    ' *********************************************************************************
+    Private Sub optQ_KeyDown(ByVal piKeyValue As Integer, ByVal pbShift As Boolean) Handles ucHyokaInputf031.puEvtKeyDown
+
+        Select Case piKeyValue
+            Case Keys.Tab
+                If pbShift Then
+                    uctShogaimei.Focus()
+                    uctShogaimei.SelectAll()
+                End If
+            Case Keys.Enter
+                uctByomei.Focus()
+                uctByomei.SelectAll()
+        End Select
 
     End Sub
 
@@ -176,7 +221,7 @@ Partial Public Class HyokaInputf03
     '     機能説明：
     '     備考　：
     ' *********************************************************************************
-    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BranchNumberInput.KeyDown
 
         pvsub_ucnEdaNo_KeyDown(e.KeyValue, e.Shift)
 
@@ -238,7 +283,7 @@ Partial Public Class HyokaInputf03
     '     機能説明：
     '     備考　：
     ' *********************************************************************************
-    Private Sub cmdKanjaStart_Click(sender As Object, e As System.EventArgs)
+    Private Sub cmdKanjaStart_Click(sender As Object, e As System.EventArgs) Handles cmdKanjaStart.Click
 
         ' A click is handled as an unshifted Enter on the continue button.
         pvsub_cmdKanjaStart_KeyDown(Keys.Enter, False)
@@ -254,7 +299,7 @@ Partial Public Class HyokaInputf03
     '     機能説明：
     '     備考　：
     ' *********************************************************************************
-    Private Sub cmdKanjaStart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmdKanjaStart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmdKanjaStart.KeyDown
 
         pvsub_cmdKanjaStart_KeyDown(e.KeyValue, e.Shift)
 
@@ -269,7 +314,7 @@ Partial Public Class HyokaInputf03
     '     機能説明：
     '     備考　：
     ' *********************************************************************************
-    Private Sub cmdKanjaStart_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs)
+    Private Sub cmdKanjaStart_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles cmdKanjaStart.PreviewKeyDown
 
         pvsub_ButtonKeyStop(sender, e)
 
@@ -424,7 +469,7 @@ Partial Public Class HyokaInputf03
     '     機能説明：
     '     備考　：
     ' *********************************************************************************
-    Private Sub uctByomei_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub uctByomei_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles uctByomei.KeyDown
 
         pvsub_uctByomei_KeyDown(e.KeyValue, e.Shift)
 
@@ -448,70 +493,70 @@ Partial Public Class HyokaInputf03
     ''' <summary>
     ''' The clicked button is passed on as sender, so one handler serves every question button.
     ''' </summary>
-    Private Sub cmdQ_Click(sender As Object, e As System.EventArgs)
+    Private Sub cmdQ_Click(sender As Object, e As System.EventArgs) Handles cmdQ010.Click, cmdQ020.Click, cmdQ030.Click, cmdQ040.Click, cmdQ050.Click, cmdQ060.Click, cmdQ070.Click, cmdQ080.Click, cmdQ090.Click, cmdQ100.Click, cmdQ110.Click
 
         pvsub_cmdQ_KeyDown(sender, Keys.Enter, False)
 
     End Sub
 
-    Private Sub cmdQ_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmdQ_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles cmdQ010.KeyDown, cmdQ020.KeyDown, cmdQ030.KeyDown, cmdQ040.KeyDown, cmdQ050.KeyDown, cmdQ060.KeyDown, cmdQ070.KeyDown, cmdQ080.KeyDown, cmdQ090.KeyDown, cmdQ100.KeyDown, cmdQ110.KeyDown
 
         pvsub_cmdQ_KeyDown(sender, e.KeyValue, e.Shift)
 
     End Sub
 
-    Private Sub cmdQNext_Click(sender As Object, e As System.EventArgs)
+    Private Sub cmdQNext_Click(sender As Object, e As System.EventArgs) Handles cmdQNext.Click
 
         pvsub_cmdQNext_KeyDown(Keys.Tab, False)
 
     End Sub
 
-    Private Sub cmdQNext_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmdQNext_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles cmdQNext.KeyDown
 
         ' Every key is treated as an unshifted Tab, whatever was actually pressed.
         pvsub_cmdQNext_KeyDown(Keys.Tab, False)
 
     End Sub
 
-    Private Sub cmdQNext_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs)
+    Private Sub cmdQNext_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles cmdQNext.PreviewKeyDown
 
         pvsub_ButtonKeyStop(sender, e)
 
     End Sub
 
-    Private Sub cmdBiIdo_Click(sender As Object, e As System.EventArgs)
+    Private Sub cmdBiIdo_Click(sender As Object, e As System.EventArgs) Handles cmdBiIdo.Click
 
         pvsub_cmdBiIdo_KeyDown(Keys.Enter, False)
 
     End Sub
 
-    Private Sub cmdBiIdo_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmdBiIdo_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles cmdBiIdo.KeyDown
 
         ' Every key, including shifted ones, is treated as an unshifted Enter.
         pvsub_cmdBiIdo_KeyDown(Keys.Enter, False)
 
     End Sub
 
-    Private Sub cmdBiIdo_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs)
+    Private Sub cmdBiIdo_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles cmdBiIdo.PreviewKeyDown
 
         pvsub_ButtonKeyStop(sender, e)
 
     End Sub
 
-    Private Sub cmdFaiIdo_Click(sender As Object, e As System.EventArgs)
+    Private Sub cmdFaiIdo_Click(sender As Object, e As System.EventArgs) Handles cmdFaiIdo.Click
 
         pvsub_cmdFaiIdo_KeyDown(Keys.Enter, False)
 
     End Sub
 
-    Private Sub cmdFaiIdo_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmdFaiIdo_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles cmdFaiIdo.KeyDown
 
         ' Every key, including shifted ones, is treated as an unshifted Enter.
         pvsub_cmdFaiIdo_KeyDown(Keys.Enter, False)
 
     End Sub
 
-    Private Sub cmdFaiIdo_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs)
+    Private Sub cmdFaiIdo_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles cmdFaiIdo.PreviewKeyDown
 
         pvsub_ButtonKeyStop(sender, e)
 
