@@ -3,7 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the modal dialogs a screen opens while a test drives it: message boxes get the queued
 ''' answers (OK when none is left) and their texts are kept; any other modal form is handed to
-''' OnForm.
+''' OnForm once it is active, that is after its Activated set-up. OnForm runs the test's steps on
+''' it; the dialogs those steps open are answered meanwhile.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
@@ -26,12 +27,16 @@ Public Class Dialogs
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Messages.Add(CStr(text.GetValue(f)))
                 f.DialogResult = If(_answers.Count > 0, _answers.Dequeue(), DialogResult.OK)
-            ElseIf f.Modal AndAlso f.Visible AndAlso _seen.Add(f) AndAlso OnForm IsNot Nothing Then
-                _timer.Stop()
-                OnForm.Invoke(f)
-                _timer.Start()
+            ElseIf f.Modal AndAlso Form.ActiveForm Is f AndAlso OnForm IsNot Nothing AndAlso _seen.Add(f) Then
+                f.BeginInvoke(OnForm, f)
             End If
         Next
+    End Sub
+
+    ''' <summary>Clicks a button of a screen's ToolBar as the user does.</summary>
+    Public Shared Sub ClickToolButton(ByVal bar As ToolBar, ByVal index As Integer)
+        Dim onClick As MethodInfo = GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+        onClick.Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(index))})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

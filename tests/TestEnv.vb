@@ -39,7 +39,7 @@ Public Module TestEnv
     End Function
 
     Private Function SchemaPath() As String
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim dir As String = Path.GetDirectoryName(GetType(Dialogs).Assembly.Location)
         Do Until IO.File.Exists(Path.Combine(dir, "Mdb", "schema.sql"))
             dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
         Loop
