@@ -255,7 +255,7 @@ Partial Public Class HyokaInputf01
 
         '更新モードでカレントデータなしの時は、更新キーエラー
         If pvsShoriMode = "" Then
-            If pvfnc_SelSwGet() = 2 AndAlso pvsJiShori = "" Then
+            If pvfnc_SelSwGet() = 2 Then
                 If pvfnc_BiCountRead() = False Then
                     uctKanjaId.Focus()
                     uctKanjaId.SelectAll()
