@@ -145,7 +145,7 @@ Public Class KanjaSelf01
                 Me.Close()
             Case PVI_MENU_CLR
                 Call pvoComInp.pusub_FormClear(Me, Me.Name)
-                pvoDataTable.Clear()
+                pvoBindingSource.DataSource = pvoDataTable
                 With uctKanjaNm
                     .Focus()
                     .SelectAll()
