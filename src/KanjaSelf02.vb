@@ -214,7 +214,7 @@ Public Class KanjaSelf02
                 Me.Close()
             Case PVI_MENU_CLR
                 pvoComInp.pusub_FormClear(Me, Me.Name)
-                pvoDataTable.Clear()
+                pvoBindingSource.DataSource = pvoDataTable
                 With uctChosaNen
                     .Focus()
                     .SelectAll()

@@ -3,7 +3,7 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the modal dialogs a screen opens while a test drives it: message boxes get the queued
 ''' answers (OK when none is left) and their texts are kept; any other modal form is handed to
-''' OnForm once it is active, that is after its Activated set-up. OnForm runs the test's steps on
+''' OnForm once it is the active form (its Activated set-up may still be queued). OnForm runs the test's steps on
 ''' it; the dialogs those steps open are answered meanwhile.
 ''' </summary>
 Public Class Dialogs
