@@ -275,7 +275,7 @@ Partial Public Class HyokaInputf03
             If uctKanjaId.Text = "" Then
                 MsgBox("患者ＩＤは省略不可です。", MsgBoxStyle.Critical, "エラーメッセージ")
                 pvfnc_EdaNoChk = True
-            ElseIf pvfnc_SelSwGet() = 2 AndAlso pvsJiShori = "" Then
+            ElseIf pvfnc_SelSwGet() = 2 AndAlso pvsShoriMode = "" Then
                 If Not pvfnc_SdlCountRead() Then
                     pvfnc_EdaNoChk = True
                 End If
