@@ -356,9 +356,9 @@ Partial Public Class HyokaInputf02
                     MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "エラーメッセージ")
                 bln = True
             Else
-                ' In mode 2 with pvsJiShori empty, the count is read. Every other case reads the
-                ' record itself.
-                If pvfnc_SelSwGet() = 2 AndAlso pvsJiShori = "" Then
+                ' In mode 2 outside a hand-over (pvsShoriMode empty), the count is read. Every other
+                ' case reads the record itself.
+                If pvfnc_SelSwGet() = 2 AndAlso pvsShoriMode = "" Then
                     If Not pvfnc_FaiCountRead() Then
                         bln = True
                     End If
