@@ -23,6 +23,9 @@ Partial Public Class HyokaOutputf01
                 ' Counters are reset only after OK and before Print, so every job starts at page
                 ' and row zero, and a cancelled dialog leaves them untouched.
                 pviPage = 0 : pviRow = 0
+                ' Mono's preview leaves its own controller on the document, so the printer's is
+                ' set back before printing.
+                .Document.PrintController = New Printing.StandardPrintController
                 ' This must test the same names as above, or the printed document would differ
                 ' from the one the dialog set up.
                 If _formName = "調査票詳細" Then

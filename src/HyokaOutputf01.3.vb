@@ -291,7 +291,8 @@ Partial Public Class HyokaOutputf01
                 'ソート設定するとフォーカスが移るのを防止
                 With DetailGrid
                     .Focus()
-                    .CurrentCell = .Rows(0).Cells(0)
+                    ' A search that found nothing leaves the button on over an empty grid.
+                    If .RowCount > 0 Then .CurrentCell = .Rows(0).Cells(0)
                 End With
 
 

@@ -10,9 +10,17 @@ Partial Public Class HyokaOutputf01
 
     Private Sub pvsub_ppdPrintPreview_Load(ByVal poSender As System.Object, ByVal poE As System.EventArgs)
 
-        ' The preview dialog's second control is taken to be its tool strip, and its first item
-        ' the built-in print button. This depends on the dialog's own control layout; if
-        ' Controls(1) is not a ToolStrip, the implicit conversion throws.
+        ' Under Mono the preview dialog's first control is a ToolBar whose first button is the
+        ' print button; its clicks are sent to print_start instead. Load runs on every
+        ' ShowDialog, so the handler is taken off before it is added.
+        Dim loBar As ToolBar = TryCast(ppdPrintPreview.Controls(0), ToolBar)
+        If loBar IsNot Nothing Then
+            RemoveHandler loBar.ButtonClick, AddressOf pvsub_PrintBar_ButtonClick
+            AddHandler loBar.ButtonClick, AddressOf pvsub_PrintBar_ButtonClick
+            Exit Sub
+        End If
+        ' Under Windows the second control is its tool strip, and its first item the built-in
+        ' print button, which is replaced here.
         Dim lo_ts As ToolStrip = ppdPrintPreview.Controls(1)
         Dim loImage As Image
 
@@ -40,6 +48,10 @@ Partial Public Class HyokaOutputf01
         'イベントを捕捉する
         AddHandler btnPrint.Click, AddressOf print_start
 
+    End Sub
+
+    Private Sub pvsub_PrintBar_ButtonClick(ByVal poSender As Object, ByVal poE As ToolBarButtonClickEventArgs)
+        If poE.Button Is CType(poSender, ToolBar).Buttons(0) Then print_start(poSender, poE)
     End Sub
 
 

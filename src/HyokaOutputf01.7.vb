@@ -309,6 +309,12 @@ Partial Public Class HyokaOutputf01
             ' DBのデータをDATAGRIDVIEWに表示する
             Me.DetailGrid.AutoGenerateColumns = False
             Me.pvoDataTable.Load(voOleDbDataReader)
+            ' The same DataTable is reused on every search, and Clear keeps its columns, so
+            ' "sel" may already exist from an earlier load. Adding it again would throw.
+            ' It is added before binding, so the grid's check box column is bound to it.
+            If Not Me.pvoDataTable.Columns.Contains("sel") Then
+                Me.pvoDataTable.Columns.Add("sel", Type.GetType("System.Boolean"))
+            End If
             Me.pvoBindingSource.DataSource = Me.pvoDataTable
             Me.DetailGrid.DataSource = Me.pvoBindingSource
             Me.bnaMeisai.BindingSource = Me.pvoBindingSource
@@ -321,11 +327,6 @@ Partial Public Class HyokaOutputf01
                 Me.DetailGrid.DataSource = Nothing
                 Me.bnaMeisai.BindingSource = Nothing
             Else
-                ' The same DataTable is reused on every search, and Clear keeps its columns, so
-                ' "sel" may already exist from an earlier load. Adding it again would throw.
-                If Not Me.pvoDataTable.Columns.Contains("sel") Then
-                    Me.pvoDataTable.Columns.Add("sel", Type.GetType("System.Boolean"))
-                End If
                 ' A newly added column holds DBNull. Setting False gives every checkbox a definite
                 ' unchecked state, and Select("sel = True") then finds only rows the user ticked.
                 For viRow = 0 To Me.pvoDataTable.Rows.Count - 1
@@ -384,6 +385,9 @@ Partial Public Class HyokaOutputf01
         With Me.tbaMenu
             .Focus()
         End With
+        ' Mono leaves the current row's edit open after the focus moves; ending it puts the
+        ' tick into the table.
+        Me.pvoBindingSource.EndEdit()
 
         ' 選択行の取得
         vasDataDrow = pvoDataTable.Select("sel = True")
@@ -452,6 +456,9 @@ Partial Public Class HyokaOutputf01
         With Me.tbaMenu
             .Focus()
         End With
+        ' Mono leaves the current row's edit open after the focus moves; ending it puts the
+        ' tick into the table.
+        Me.pvoBindingSource.EndEdit()
 
         ' 選択行の取得
         vasDataDrow = pvoDataTable.Select("sel = True")

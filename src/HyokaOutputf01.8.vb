@@ -21,6 +21,9 @@ Partial Public Class HyokaOutputf01
         ' This must run before the Select below. Otherwise a checkbox still being edited is not
         ' yet in pvoDataTable and its row is missed.
         tbaMenu.Focus()
+        ' Mono leaves the current row's edit open after the focus moves; ending it puts the
+        ' tick into the table.
+        pvoBindingSource.EndEdit()
 
         Dim dRow() As System.Data.DataRow
         ' Only rows whose sel column is True are exported. With none ticked, no file dialog is
