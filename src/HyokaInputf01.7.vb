@@ -30,7 +30,7 @@ Partial Public Class HyokaInputf01
             End With
 
             'コマンドテキスト設定
-            strSql = "SELECT COUNT(eda_no) as eda_no " &
+            strSql = "SELECT MAX(eda_no) as eda_no " &
                      "FROM td_Bi " &
                      "GROUP BY chosa_nen, kanja_id " &
                      "HAVING chosa_nen = @chosa_nen AND kanja_id = @kanja_id"
@@ -53,9 +53,8 @@ Partial Public Class HyokaInputf01
                 If objReade.HasRows = True Then
                     objReade.Read()
 
-                    ' The proposed record number is the count plus one, e.g. rows 1, 2 and 3 give
-                    ' 4. It equals the next free number only while the existing numbers run from 1
-                    ' without gaps.
+                    ' The proposed record number is the highest number plus one, e.g. rows 1 and 3
+                    ' give 4.
                     EdaNumberInput.Text = pvoComProc.pufnc_DBNullToZero(objReade("eda_no")) + 1
                 Else
                     EdaNumberInput.Text = 1

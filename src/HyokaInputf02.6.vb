@@ -304,7 +304,7 @@ Partial Public Class HyokaInputf02
             ''Fai枝番数取得
             tmpSql = "" _
                   & "SELECT " _
-                  & "COUNT(eda_no) as eda_no " _
+                  & "MAX(eda_no) as eda_no " _
                   & "FROM td_Fai " _
                   & "GROUP BY chosa_nen, kanja_id " _
                   & "HAVING chosa_nen = @chosa_nen AND kanja_id = @kanja_id"

@@ -310,12 +310,12 @@ Partial Public Class HyokaInputf03
                 .CommandType = CommandType.Text
 
                 'SDL件数を取得
-                SQLtxt = "SELECT COUNT(eda_no) as eda_no " & _
+                SQLtxt = "SELECT MAX(eda_no) as eda_no " & _
                          "FROM td_Sdl " & _
                          "GROUP BY chosa_nen, kanja_id " & _
                          "HAVING chosa_nen = @chosa_nen " & _
                          "AND kanja_id = @kanja_id"
-                ' The query counts rows per survey year and patient. HAVING keeps only the group
+                ' The query takes the highest number per survey year and patient. HAVING keeps only the group
                 ' for the given pair, so the result has at most one row.
                 .CommandText = SQLtxt
 
@@ -336,8 +336,8 @@ Partial Public Class HyokaInputf03
                 'レコードがない場合は初期値1を設定
                 If ordDB.HasRows = True Then
                     ordDB.Read()
-                    ' The suggested entry number is the row count plus one. For example, two saved
-                    ' rows give 3. A null count is read as 0, giving 1.
+                    ' The suggested entry number is the highest number plus one. For example, rows
+                    ' 1 and 3 give 4. A null is read as 0, giving 1.
                     BranchNumberInput.Text = pvoComProc.pufnc_DBNullToZero(ordDB.Item("eda_no")) + 1
                 Else
                     ' No group means this patient has no rows for this year, so numbering starts

@@ -208,6 +208,25 @@ Public Class BiTests
         Assert.Equal("2", proposed)
     End Sub
 
+    ' With a gap in the branch numbers, 新規 proposes the number after the highest and saves under it.
+    <Fact>
+    Public Sub AddAfterAGapProposesTheNumberAfterTheHighest()
+        Record("A00001", 1) : Record("A00001", 3)
+        Dim f As HyokaInputf01 = Bi()
+        Dim proposed As String = ""
+        Dim messages = Run(f, Sub()
+                                  f.uctKanjaId.Text = "A00001"
+                                  Click(f.cmdKanjaStart)
+                                  proposed = f.EdaNumberInput.Text
+                                  Answer(f, "012010120120100")
+                                  Tool(f, 9)
+                                  Tool(f, 0)
+                              End Sub, {DialogResult.OK, DialogResult.Yes})
+        Assert.Equal({Saved, Ending}, messages)
+        Assert.Equal("4", proposed)
+        Assert.Equal(1, TestEnv.Query("SELECT * FROM td_Bi WHERE kanja_id = 'A00001' AND eda_no = 4").Rows.Count)
+    End Sub
+
     ' Each answer shows its points; Q1-Q5, 5' and Q6-Q8 add up to the first subtotal, Q9-Q12, 12' and
     ' Q13 to the second, and both to the total. 対象外 shows "-" and counts nothing.
     <Fact>

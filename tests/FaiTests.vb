@@ -249,4 +249,22 @@ Public Class FaiTests
         Assert.Equal("2", eda)
     End Sub
 
+    <Fact>
+    Public Sub NewEntryAfterAGapTakesTheNumberAfterTheHighest()
+        AddRecord(Now.Year, "A001", 1, 0)
+        AddRecord(Now.Year, "A001", 3, 0)
+        Dim f As HyokaInputf02 = Open()
+        Dim eda As String = ""
+        Dim msgs As List(Of String) = Run(f, Sub(x)
+                                                 Start(f, 2, "A001")
+                                                 eda = f.BranchNoInput.Text
+                                                 Answer(f, Enumerable.Repeat(1, 15).ToArray())
+                                                 Dialogs.ClickToolButton(f.tbaMenu, 9)
+                                                 Dialogs.ClickToolButton(f.tbaMenu, 0)
+                                             End Sub, DialogResult.OK, DialogResult.Yes)
+        Assert.Equal({"患者ＩＤ：A001 のＦＡＩ結果を登録しました。", Ended}, msgs)
+        Assert.Equal("4", eda)
+        Assert.Equal(Enumerable.Repeat(1, 15), Answers("eda_no = 4"))
+    End Sub
+
 End Class

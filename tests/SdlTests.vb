@@ -193,6 +193,22 @@ Public Class SdlTests
     End Sub
 
     <Fact>
+    Public Sub NewEntryAfterAGapTakesTheNumberAfterTheHighest()
+        TestEnv.Query("UPDATE td_Sdl SET eda_no = 3 WHERE kanja_id = '000001'")
+        TestEnv.Query("INSERT INTO td_Sdl (chosa_nen, kanja_id, eda_no, chosa_ymd) VALUES (" & Year & ", '000001', 1, '" & Format(Now, "yyyy-MM-dd") & "')")
+        Dim branch As String = ""
+        Dim messages = RunSdl(Sub(s)
+                                  Start(s, 2, "000001")
+                                  branch = s.BranchNumberInput.Text
+                                  Answer(s, 1, 2, 3, 4, 5, 1, 2, 3, 4, 5, 3)
+                                  Dialogs.ClickToolButton(s.tbaMenu, 9)
+                              End Sub)
+        Assert.Equal("4", branch)
+        Assert.Equal("患者ＩＤ：000001 のＳＤＬ結果を登録しました。", messages(0))
+        Assert.NotNull(Row("000001", 4))
+    End Sub
+
+    <Fact>
     Public Sub MoveToBiHandsTheKeyToTheMenuWhichOpensBi()
         Dim menu As New shogaiHyokaf01
         Dim key As String = ""
