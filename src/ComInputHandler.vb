@@ -198,6 +198,7 @@ Public Class ComInputHandler
                                      ByVal piKeyValue As Integer, _
                                      ByVal pbShift As Boolean) As Integer
 
+        piKeyValue = piKeyValue And Keys.KeyCode
         '   選択されているコントロールが複合コントロールでないかのチェック
         Select Case Mid(poForm.ActiveControl.Name, 1, 3)
             ' ActiveControl must not be Nothing. Names shorter than three characters fall through
@@ -223,6 +224,7 @@ Public Class ComInputHandler
                                          ByVal piKeyValue As Integer, _
                                          ByVal pbShift As Boolean) As Integer
 
+        piKeyValue = piKeyValue And Keys.KeyCode
         '   選択されているコントロールが複合コントロールでないかのチェック
         Select Case Mid(poUserControl.ActiveControl.Name, 1, 3)
             ' Same mapping as pufnc_FctrlTreatGet, but applied to the active control inside a

@@ -176,7 +176,7 @@ Partial Public Class HyokaInputf01
         Dim tmpShift As Boolean
         ' Under Option Strict Off, the Integer key value converts implicitly to Keys for the
         ' comparison below.
-        tmpKeyValue = piKeyValue
+        tmpKeyValue = piKeyValue And Keys.KeyCode
         tmpShift = pbShift
 
         Select Case tmpKeyValue

@@ -285,6 +285,7 @@ Partial Public Class HyokaInputf02
 
     '設問内のキー入力処理：Shift+Tabは障害名へ、Enterは病名へ
     Private Sub optQ_KeyDown(ByVal piKeyValue As Integer, ByVal pbShift As Boolean) Handles ucHyokaInputf021.puEvtKeyDown
+        piKeyValue = piKeyValue And Keys.KeyCode
         If piKeyValue = Keys.Tab AndAlso pbShift Then
             uctShogaimei.Focus()
             uctShogaimei.SelectAll()

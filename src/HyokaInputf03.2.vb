@@ -73,6 +73,7 @@ Partial Public Class HyokaInputf03
     ' *********************************************************************************
     Private Sub optQ_KeyDown(ByVal piKeyValue As Integer, ByVal pbShift As Boolean) Handles ucHyokaInputf031.puEvtKeyDown
 
+        piKeyValue = piKeyValue And Keys.KeyCode
         Select Case piKeyValue
             Case Keys.Tab
                 If pbShift Then

@@ -227,6 +227,22 @@ Public Class BiTests
         Assert.Equal(1, TestEnv.Query("SELECT * FROM td_Bi WHERE kanja_id = 'A00001' AND eda_no = 4").Rows.Count)
     End Sub
 
+    ' Shift+Tab on the first question is handed up by the question page and moves back to 障害名.
+    <Fact>
+    Public Sub ShiftTabOnTheFirstQuestionMovesBackToTheDisabilityName()
+        Dim f As HyokaInputf01 = Bi()
+        Dim focused As String = ""
+        Run(f, Sub()
+                   f.uctKanjaId.Text = "A00001"
+                   Click(f.cmdKanjaStart)
+                   f.ucHyokaInputf011.optQ010_0.Focus()
+                   TestEnv.PressKey(f.ucHyokaInputf011.optQ010_0, Keys.Shift Or Keys.Tab)
+                   focused = f.ActiveControl.Name
+                   Tool(f, 0)
+               End Sub, {DialogResult.Yes})
+        Assert.Equal("uctShogaimei", focused)
+    End Sub
+
     ' Each answer shows its points; Q1-Q5, 5' and Q6-Q8 add up to the first subtotal, Q9-Q12, 12' and
     ' Q13 to the second, and both to the total. 対象外 shows "-" and counts nothing.
     <Fact>

@@ -76,6 +76,19 @@ Public Class KanjaHoshuTests
     End Sub
 
     <Fact>
+    Public Sub ShiftTabMovesBackFromTheKanaToTheName()
+        TestEnv.NewWorkFolder(True)
+        Dim focused As String = ""
+        Run(Sub(s)
+                Start(s, Add, "000001")
+                s.uctKanjaKana.Focus()
+                TestEnv.PressKey(s.uctKanjaKana, Keys.Shift Or Keys.Tab)
+                focused = s.ActiveControl.Name
+            End Sub)
+        Assert.Equal("uctKanjaNm", focused)
+    End Sub
+
+    <Fact>
     Public Sub AddRefusesARegisteredId()
         TestEnv.NewWorkFolder(True)
         Register("000001", "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ")

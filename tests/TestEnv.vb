@@ -38,6 +38,11 @@ Public Module TestEnv
         Return table
     End Function
 
+    ''' <summary>Raises a control's KeyDown as the window system hands a key over, modifiers included.</summary>
+    Public Sub PressKey(ByVal target As Control, ByVal keyData As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {New KeyEventArgs(keyData)})
+    End Sub
+
     Private Function SchemaPath() As String
         Dim dir As String = Path.GetDirectoryName(GetType(Dialogs).Assembly.Location)
         Do Until IO.File.Exists(Path.Combine(dir, "Mdb", "schema.sql"))
