@@ -93,6 +93,11 @@ Partial Public Class HyokaInputf02
         pvsub_Activated()
     End Sub
 
+    'Shown後処理
+    Private Sub HyokaInputf02_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        pvsub_Shown()
+    End Sub
+
     'ツールメニュー選択処理（ボタンの位置で処理を選ぶ）
     Private Sub tbaMenu_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles tbaMenu.ButtonClick
         pvsub_ToolMenu(tbaMenu.Buttons.IndexOf(e.Button))
