@@ -112,8 +112,7 @@ Public Class SdlTests
                    totals.Add(String.Join(" ", s.lblQ010.Text, s.lblP1.Text, s.lblPG.Text))
                    ' Enter on the last question leaves the questions for the disease name.
                    s.ucHyokaInputf031.optQ110_0.Focus()
-                   GetType(HyokaInputf031).GetMethod("q110_KeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
-                       .Invoke(s.ucHyokaInputf031, {s.ucHyokaInputf031.optQ110_0, New KeyEventArgs(Keys.Enter)})
+                   TestEnv.PressKey(s.ucHyokaInputf031.optQ110_0, Keys.Enter)
                    totals.Add(s.ActiveControl.Name)
                End Sub)
         Assert.Equal({"4 14 6 7 3 5 35", "1 10 31", "uctByomei"}, totals)
