@@ -103,7 +103,7 @@ Public Class ComInputHandler
 
         pufnc_VerGet = " Ver " & asmname.Version.Major & "." & _
                        asmname.Version.Minor & "." & _
-                       asmname.Version.Revision
+                       asmname.Version.Build
 
     End Function
 
