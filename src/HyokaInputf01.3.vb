@@ -1366,6 +1366,7 @@ Partial Public Class HyokaInputf01
 
                         '関係者インスタンス解放
                         .Close()
+                        .Dispose()
 
 
                     End With
@@ -1400,6 +1401,7 @@ Partial Public Class HyokaInputf01
 
                         '関係者インスタンス解放
                         .Close()
+                        .Dispose()
 
 
                     End With
