@@ -78,6 +78,17 @@ Public Class ComProcMdb
 
     End Function
 
+    '満年齢（生年月日 -> 基準日)
+    Public Function pufnc_Nenrei(ByVal pdBirth As Date, ByVal pdKijun As Date) As Integer
+
+        ' The difference in years, less one while the birthday of the base year is still ahead.
+        pufnc_Nenrei = pdKijun.Year - pdBirth.Year
+        If pdBirth.AddYears(pufnc_Nenrei) > pdKijun Then
+            pufnc_Nenrei -= 1
+        End If
+
+    End Function
+
 
     ''' -----------------------------------------------------------
     ''' Function プレースホルダーの初期化

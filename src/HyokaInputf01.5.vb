@@ -23,7 +23,6 @@ Partial Public Class HyokaInputf01
         Dim sSql As String = ""
         Dim sYmd As String = ""
         Dim sSex As String = ""
-        Dim tsAge As TimeSpan
 
         '+++++++++++++++++++++++++++
         'テキストチェック
@@ -112,11 +111,7 @@ Partial Public Class HyokaInputf01
                         ' the survey date. Otherwise it shows 0, and the standard lookup below
                         ' then uses 0 as the age.
                         If IsDate(ucdBirthYmd.ucValueSeireki) = True AndAlso CDate(ucdBirthYmd.ucValueSeireki) < ucdChosaYmd.ucDateTimeValue Then
-                            tsAge = ucdChosaYmd.ucDateTimeValue.Subtract(ucdBirthYmd.ucDateTimeValue)
-                            ' Adds the elapsed span to 0001-01-01 and reads the year, so whole
-                            ' years of age are that year minus one. Example: a span of 10 years
-                            ' and 3 days lands in year 11, giving age 10.
-                            ucnNenrei.Text = CStr(New Date(tsAge.Ticks).Year - 1)
+                            ucnNenrei.Text = CStr(pvoComProc.pufnc_Nenrei(ucdBirthYmd.ucDateTimeValue, ucdChosaYmd.ucDateTimeValue))
                         Else
                             ucnNenrei.Text = CStr(0)
                         End If
