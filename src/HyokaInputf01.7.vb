@@ -92,7 +92,6 @@ Partial Public Class HyokaInputf01
         Dim objConne As New OleDbConnection
         Dim objComme As New OleDbCommand
         Dim objReade As OleDbDataReader = Nothing
-        Dim spanAge As TimeSpan
         Dim bolEndFlag As Boolean
 
         bolEndFlag = False
@@ -137,12 +136,7 @@ Partial Public Class HyokaInputf01
                     End If
                     '年齢
                     If IsDate(ucdBirthYmd.ucValueSeireki) = True AndAlso CDate(ucdBirthYmd.ucValueSeireki) < ucdChosaYmd.ucDateTimeValue Then
-                        spanAge = ucdChosaYmd.ucDateTimeValue.Subtract(ucdBirthYmd.ucDateTimeValue)
-                        ' A DateTime built from the span's ticks counts from 0001-01-01, so Year -
-                        ' 1 is the number of whole years elapsed. Example: born 2000-04-01 and
-                        ' surveyed 2010-06-01 gives 3713 days, which lands in year 11, so the age
-                        ' is 10.
-                        ucnNenrei.Text = New DateTime(spanAge.Ticks).Year - 1
+                        ucnNenrei.Text = pvoComProc.pufnc_Nenrei(ucdBirthYmd.ucDateTimeValue, ucdChosaYmd.ucDateTimeValue)
                     Else
                         ucnNenrei.Text = 0
                     End If
