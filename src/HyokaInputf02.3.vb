@@ -505,6 +505,7 @@ Partial Public Class HyokaInputf02
                             pvsub_uctKanjaId_KeyDown(piKeyValue, pbShift)
                         End If
                         .Close()
+                        .Dispose()
                     End With
                 Else
                     Dim oKanjaSelf As New KanjaSelf02()
@@ -525,6 +526,7 @@ Partial Public Class HyokaInputf02
                             pvsub_ucnEdaNo_KeyDown(piKeyValue, pbShift)
                         End If
                         .Close()
+                        .Dispose()
                     End With
                 End If
 
