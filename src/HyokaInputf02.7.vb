@@ -113,15 +113,7 @@ Partial Public Class HyokaInputf02
                 If IsDate(ucdBirthYmd.ucValueSeireki) = True AndAlso _
                         ucdBirthYmd.ucValueSeireki < ucdChosaYmd.ucDateTimeValue Then
 
-                    Dim ldtsSpan As TimeSpan = ucdChosaYmd.ucDateTimeValue.Subtract(ucdBirthYmd.ucDateTimeValue)
-
-                    ' The span's ticks become a date counted from 1 January of year 1, so its year
-                    ' minus one gives completed years. For example, born 10 March 2000 and
-                    ' surveyed 10 March 2010 is 3652 days, which lands on 1 January of year 11, so
-                    ' the age is 10. One day earlier it lands on 31 December of year 10, so the
-                    ' age is 9. Near a birthday the result can be a day off, because the leap days
-                    ' in the span need not match those of years 1 onward.
-                    ucnNenrei.Text = New System.DateTime(ldtsSpan.Ticks).Year - 1
+                    ucnNenrei.Text = pvoComProc.pufnc_Nenrei(ucdBirthYmd.ucDateTimeValue, ucdChosaYmd.ucDateTimeValue)
                 Else
                     ' With age 0, the standard values show only if some tm_Standard band covers 0.
                     ' If none does, the labels are blanked.
