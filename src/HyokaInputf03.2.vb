@@ -1483,6 +1483,7 @@ Partial Public Class HyokaInputf03
                                 Call pvsub_uctKanjaId_KeyDown(piKeyValue, pbShift)
                             End If
                             .Close()
+                            .Dispose()
                         End With
                     Else
                         '患者選択呼び出し
@@ -1503,6 +1504,7 @@ Partial Public Class HyokaInputf03
                                 Call pvsub_ucnEdaNo_KeyDown(piKeyValue, pbShift)
                             End If
                             .Close()
+                            .Dispose()
                         End With
                     End If
                 Case 2
