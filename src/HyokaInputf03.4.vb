@@ -22,7 +22,6 @@ Partial Public Class HyokaInputf03
         Dim wcmd As New OleDb.OleDbCommand()
         Dim wrdr As OleDb.OleDbDataReader
         Dim wintRsNum As Integer
-        Dim wtspSagaku As TimeSpan
         Dim wstrSeibetsu As String
         Dim wstrJitaiSQL As String
         Dim wstrJoken As String
@@ -123,14 +122,7 @@ Partial Public Class HyokaInputf03
                         ' the survey date; otherwise it is set to 0, and the standard lookup below
                         ' then searches for age 0.
                         If IsDate(ucdBirthYmd.ucValueSeireki) = True AndAlso ucdBirthYmd.ucValueSeireki < ucdChosaYmd.ucDateTimeValue Then
-                            wtspSagaku = ucdChosaYmd.ucDateTimeValue.Subtract(ucdBirthYmd.ucDateTimeValue)
-                            ' Whole years between birth and survey date: the day span is turned
-                            ' into a date counted from 0001-01-01, and that date's year minus one
-                            ' is the age. Example: birth 2000-04-01, survey 2010-10-01 is 3835
-                            ' days, which lands on 0011-07-03, so the age is 11 - 1 = 10.
-                            With New Date(wtspSagaku.Ticks)
-                                ucnNenrei.Text = .Year - 1
-                            End With
+                            ucnNenrei.Text = pvoComProc.pufnc_Nenrei(ucdBirthYmd.ucDateTimeValue, ucdChosaYmd.ucDateTimeValue)
                         Else
                             ucnNenrei.Text = 0
                         End If
