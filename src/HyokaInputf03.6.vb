@@ -16,7 +16,6 @@ Partial Public Class HyokaInputf03
 
         Dim voDbConnect As OleDb.OleDbConnection
         Dim voDbCommand As OleDb.OleDbCommand
-        Dim voSpan As TimeSpan
 
         'インスタンス生成
         voDbConnect = New OleDb.OleDbConnection
@@ -90,11 +89,7 @@ Partial Public Class HyokaInputf03
 
                     '年齢計算
                     If IsDate(ucdBirthYmd.ucValueSeireki) AndAlso CDate(ucdBirthYmd.ucValueSeireki) < ucdChosaYmd.ucDateTimeValue Then
-                        voSpan = ucdChosaYmd.ucDateTimeValue.Subtract(ucdBirthYmd.ucDateTimeValue)
-                        ' The span is read as a date counted from year 1, so one year is
-                        ' subtracted. Example: a span of 3660 days lands in year 11 of that
-                        ' calendar, giving an age of 10.
-                        ucnNenrei.Text = CStr((New DateTime(voSpan.Ticks)).Year - 1)
+                        ucnNenrei.Text = CStr(pvoComProc.pufnc_Nenrei(ucdBirthYmd.ucDateTimeValue, ucdChosaYmd.ucDateTimeValue))
                     Else
                         ucnNenrei.Text = CStr(0)
                     End If
