@@ -287,6 +287,7 @@ Partial Public Class HyokaOutputf01
                     Cursor.Current = Cursors.Default        'カーソルを戻す
 
                 End If
+                VoMeisaiSort.Dispose()
 
                 'ソート設定するとフォーカスが移るのを防止
                 With DetailGrid
