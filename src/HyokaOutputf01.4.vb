@@ -20,9 +20,7 @@ Partial Public Class HyokaOutputf01
         '印刷処理
         Dim vs_ChosaYMD As String
         Dim vi_Age As Integer
-        Dim vs_Age As TimeSpan
         Dim vs_wareki As String
-        Dim vDrToday As DateTime
 
         ' With no grid rows nothing is drawn and HasMorePages keeps its default of False, so the
         ' job ends after this one empty page.
@@ -103,16 +101,7 @@ Partial Public Class HyokaOutputf01
                         ' A missing, unparsable or future birth date gives an age of 0.
                         If IsDate(vdrSel("birth_ymd")) Then
                             If vdrSel("birth_ymd") < Now Then
-                                ' The elapsed span is laid onto DateTime.MinValue (year 1), and
-                                ' the resulting year minus one counts as completed years. For
-                                ' example, 3651 days lands in year 10 and gives 9, while 3652 days
-                                ' lands in year 11 and gives 10. The leap days counted are those
-                                ' of years 1 onward, not the years actually lived. Within a day or
-                                ' two of a birthday the result can therefore differ by one from
-                                ' counting birthdays on the calendar.
-                                vs_Age = Now.Subtract(vdrSel("birth_ymd"))
-                                vDrToday = New DateTime(CType(vs_Age.Ticks, Long))
-                                vi_Age = vDrToday.Year - 1
+                                vi_Age = pvoComProc.pufnc_Nenrei(vdrSel("birth_ymd"), Now)
                             Else
                                 vi_Age = 0
                             End If
