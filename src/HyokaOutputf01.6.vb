@@ -159,6 +159,7 @@ Partial Public Class HyokaOutputf01
                         End If
                         'フォームを閉じる
                         .Close()
+                        .Dispose()
                     End With
 
                 Case Is = 2
