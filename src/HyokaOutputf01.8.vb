@@ -10,7 +10,6 @@ Partial Public Class HyokaOutputf01
         Dim wkToolBar As System.Windows.Forms.ToolBar
 
         Dim nenrei As Integer = 0
-        Dim tsNenrei As TimeSpan
 
         Dim str_out As String = ""
         Dim fs As System.IO.StreamWriter
@@ -129,19 +128,15 @@ Partial Public Class HyokaOutputf01
 
                 ' Text columns are wrapped in double quotes, while numeric columns such as eda_no,
                 ' chosa_nen and the scores are written bare.
-                str_out = """" & dRow(idx).Item("kanja_id") & """"
+                str_out = """" & CStr(dRow(idx).Item("kanja_id") & "").Replace("""", """""") & """"
                 str_out += "," & dRow(idx).Item("eda_no")
-                str_out += ",""" & dRow(idx).Item("kanja_nm") & """"
-                str_out += ",""" & dRow(idx).Item("seibetsu_nm") & """"
+                str_out += ",""" & CStr(dRow(idx).Item("kanja_nm") & "").Replace("""", """""") & """"
+                str_out += ",""" & CStr(dRow(idx).Item("seibetsu_nm") & "").Replace("""", """""") & """"
 
                 If IsDBNull(dRow(idx).Item("birth_ymd")) = False AndAlso _
                             IsDate(dRow(idx).Item("birth_ymd")) = True AndAlso _
                             dRow(idx).Item("birth_ymd") < Now() Then
-                    tsNenrei = Now().Subtract(dRow(idx).Item("birth_ymd"))
-                    ' The span is turned into a date counted from 0001/01/01, so its year minus 1
-                    ' gives the whole years elapsed. For example, a 365-day span lands on
-                    ' 0002/01/01, which gives age 1, and 364 days gives 0.
-                    nenrei = New Date(tsNenrei.Ticks).Year - 1
+                    nenrei = pvoComProc.pufnc_Nenrei(dRow(idx).Item("birth_ymd"), Now())
                     str_out = str_out & "," & CStr(nenrei)
                 Else
                     str_out = str_out & ","
@@ -149,8 +144,8 @@ Partial Public Class HyokaOutputf01
 
 
                 str_out += "," & dRow(idx).Item("chosa_nen")
-                str_out += ",""" & dRow(idx).Item("byomei") & """"
-                str_out += ",""" & dRow(idx).Item("shogaimei") & """"
+                str_out += ",""" & CStr(dRow(idx).Item("byomei") & "").Replace("""", """""") & """"
+                str_out += ",""" & CStr(dRow(idx).Item("shogaimei") & "").Replace("""", """""") & """"
 
                 'BI
                 If IsDBNull(dRow(idx).Item("bi_chosa_ymd")) = False AndAlso _
@@ -171,8 +166,7 @@ Partial Public Class HyokaOutputf01
                     If IsDBNull(dRow(idx).Item("birth_ymd")) = False AndAlso _
                                 IsDate(dRow(idx).Item("birth_ymd")) = True AndAlso _
                                 dRow(idx).Item("birth_ymd") < dRow(idx).Item("bi_chosa_ymd") Then
-                        tsNenrei = dRow(idx).Item("bi_chosa_ymd").Subtract(dRow(idx).Item("birth_ymd"))
-                        nenrei = New Date(tsNenrei.Ticks).Year - 1
+                        nenrei = pvoComProc.pufnc_Nenrei(dRow(idx).Item("birth_ymd"), dRow(idx).Item("bi_chosa_ymd"))
                         str_out = str_out & "," & CStr(nenrei)
                     Else
                         str_out = str_out & ","
@@ -216,8 +210,7 @@ Partial Public Class HyokaOutputf01
                     If IsDBNull(dRow(idx).Item("birth_ymd")) = False AndAlso _
                                 IsDate(dRow(idx).Item("birth_ymd")) = True AndAlso _
                                 dRow(idx).Item("birth_ymd") < dRow(idx).Item("fai_chosa_ymd") Then
-                        tsNenrei = dRow(idx).Item("fai_chosa_ymd").Subtract(dRow(idx).Item("birth_ymd"))
-                        nenrei = New Date(tsNenrei.Ticks).Year - 1
+                        nenrei = pvoComProc.pufnc_Nenrei(dRow(idx).Item("birth_ymd"), dRow(idx).Item("fai_chosa_ymd"))
                         str_out = str_out & "," & CStr(nenrei)
                     Else
                         str_out = str_out & ","
@@ -264,8 +257,7 @@ Partial Public Class HyokaOutputf01
                     If IsDBNull(dRow(idx).Item("birth_ymd")) = False AndAlso _
                                 IsDate(dRow(idx).Item("birth_ymd")) = True AndAlso _
                                 dRow(idx).Item("birth_ymd") < dRow(idx).Item("sdl_chosa_ymd") Then
-                        tsNenrei = dRow(idx).Item("sdl_chosa_ymd").Subtract(dRow(idx).Item("birth_ymd"))
-                        nenrei = New Date(tsNenrei.Ticks).Year - 1
+                        nenrei = pvoComProc.pufnc_Nenrei(dRow(idx).Item("birth_ymd"), dRow(idx).Item("sdl_chosa_ymd"))
                         str_out = str_out & "," & CStr(nenrei)
                     Else
                         str_out = str_out & ","
