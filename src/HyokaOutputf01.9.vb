@@ -26,7 +26,6 @@ Partial Public Class HyokaOutputf01
         Dim sbSql As String                         'SQL分
         Dim ssEx As Exception                       'EXCEPTION
         Dim oBirthYmd As DateTime
-        Dim oTp As TimeSpan                         '時間間隔
         Dim iAge As Integer
         Dim ssSeibetsu As String
 
@@ -87,13 +86,7 @@ Partial Public Class HyokaOutputf01
                     ' The birth date must be strictly before the survey date. A same-day or later
                     ' birth date counts as failure and skips the standard lookup.
                     If oBirthYmd < poChosaYmd Then
-                        oTp = poChosaYmd.Subtract(oBirthYmd)
-                        ' Putting the elapsed span into a DateTime counts from year 1, so Year - 1
-                        ' is the number of whole years elapsed. Example: a span of 3652 days lands
-                        ' in year 11, giving age 10.
-                        With New DateTime(oTp.Ticks)
-                            iAge = .Year - 1
-                        End With
+                        iAge = pvoComProc.pufnc_Nenrei(oBirthYmd, poChosaYmd)
                     Else
                         blRtn = True
                     End If
