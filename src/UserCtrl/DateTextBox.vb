@@ -753,9 +753,9 @@ Public Class DateTextBox
             Case "a00年00月00日", ">a00年00月00日" '元号(A-N)yy年MM月dd日
                 psDate = psEra & pdDate.ToString("yy年MM月dd日", pvoCulture)
             Case "A00/00/00" '漢字１文字元号(大正・昭和・平成)yy/MM/dd
-                psDate = pdDate.ToString("gyy/MM/dd", pvoCulture)
+                psDate = pvoCIF.GetAbbreviatedEraName(pvoCIF.Calendar.GetEra(pdDate)) & pdDate.ToString("yy/MM/dd", pvoCulture)
             Case "A00年00月00日" '漢字１文字元号(大正・昭和・平成)yy年MM月dd日
-                psDate = pdDate.ToString("gyy年MM月dd日", pvoCulture)
+                psDate = pvoCIF.GetAbbreviatedEraName(pvoCIF.Calendar.GetEra(pdDate)) & pdDate.ToString("yy年MM月dd日", pvoCulture)
             Case "AA00/00/00" '漢字２文字元号(明治・大正・昭和・平成)yy/MM/dd
                 psDate = pdDate.ToString("ggyy/MM/dd", pvoCulture)
             Case "AA00年00月00日" '漢字２文字元号(明治・大正・昭和・平成)yy年MM月dd日
