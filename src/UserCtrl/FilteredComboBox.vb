@@ -308,6 +308,7 @@ Public Class FilteredComboBox : Inherits ComboBox
         Dim i, intColX As Integer
         Dim fontBrush As Brush
         Dim boxBrush As Brush
+        Dim newBrush As Brush = Nothing
         Dim pen As Pen = New Pen(Color.Brown)
 
         Dim rect As Rectangle = New Rectangle( _
@@ -318,7 +319,7 @@ Public Class FilteredComboBox : Inherits ComboBox
               )
 
         '項目選択状況により背景を設定
-        If e.State = DrawItemState.Selected Then
+        If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
             '選択された項目は選択状態の色で描画する
             fontBrush = SystemBrushes.HighlightText
             boxBrush = SystemBrushes.Highlight
@@ -329,6 +330,7 @@ Public Class FilteredComboBox : Inherits ComboBox
                     boxBrush = SystemBrushes.Window
                 Else
                     boxBrush = New SolidBrush(pvoListColor)
+                    newBrush = boxBrush
                 End If
             Else
                 fontBrush = SystemBrushes.WindowText
@@ -336,6 +338,7 @@ Public Class FilteredComboBox : Inherits ComboBox
                     boxBrush = SystemBrushes.Control
                 Else
                     boxBrush = New SolidBrush(ucReadOnlyColor)
+                    newBrush = boxBrush
                 End If
             End If
         End If
@@ -351,7 +354,8 @@ Public Class FilteredComboBox : Inherits ComboBox
 
         Dim sCellValue As String
 
-        If cbx.DataSource Is Nothing Then
+        If e.Index < 0 Then
+        ElseIf cbx.DataSource Is Nothing Then
             ' Without a DataSource, items are drawn as plain strings at x 0, and empty items are
             ' skipped.
             If cbx.Items(e.Index) <> "" Then
@@ -397,7 +401,7 @@ Public Class FilteredComboBox : Inherits ComboBox
                 End If
                 '定義されている列項目より指定されている列数が多い場合
                 If lp > pvsDropDownColItem.Length Then
-                    lp = pviDropDownCols
+                    lp = pvsDropDownColItem.Length
                 End If
 
                 'Loop内でDrawStringする列のX座標開始位置を決定する変数intMargin
@@ -429,6 +433,9 @@ Public Class FilteredComboBox : Inherits ComboBox
                 End With
             End If
         End If
+
+        pen.Dispose()
+        If newBrush IsNot Nothing Then newBrush.Dispose()
     End Sub
 
     '-------------------------
@@ -624,7 +631,7 @@ Public Class FilteredComboBox : Inherits ComboBox
 
             If intLen > 0 And intLen < Me.MaxLength Then
 
-                Me.Text = New String("0"c, Me.MaxLength - intLen) & Me.Text
+                Me.Text = New String("0"c, Me.MaxLength - intLen) & sMoji
 
             End If
 
@@ -691,9 +698,10 @@ Public Class FilteredComboBox : Inherits ComboBox
         End If
 
         ''フォント太字解除
-        If Me.pvbFocusFont = True Then
+        If Me.pvbFocusFont = True AndAlso Me.pvoOriginalFont IsNot Nothing Then
             Me.Font.Dispose()
             Me.Font = Me.pvoOriginalFont
+            Me.pvoOriginalFont = Nothing
         End If
 
         MyBase.OnLeave(e)
