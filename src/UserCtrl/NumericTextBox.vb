@@ -203,6 +203,7 @@ Public Class NumericTextBox
     Private Sub NumericTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.TextChanged
         'CARETPOSの修復をするために必要
         Dim l_SelectionStart As Integer = Me.SelectionStart
+        Dim l_DigitsRight As Integer = System.Text.RegularExpressions.Regex.Matches(Me.Text.Substring(Me.SelectionStart), "[0-9]").Count
         Dim l_sStr As String = Me.Text
         Dim l_Chk_sStr As String = ""
         Dim l_Ret_sStr As String = ""
@@ -256,6 +257,7 @@ Public Class NumericTextBox
             ' An empty result shows the mask's zero: "0" with ucEmptToZero, otherwise nothing
             ' under "#" or "#,###".
             l_Ret_sStr = "0"
+            pvsOldValue = l_Ret_sStr
             pvbChangeFlg = True
             Me.Text = String.Format("{0:" + pvsMask + "}", CLng(l_Ret_sStr))
 
@@ -293,15 +295,15 @@ Public Class NumericTextBox
             pvbChangeFlg = False
 
             'SelectionStart の設定'
-            l_SelectionStart = l_SelectionStart + System.Text.RegularExpressions.Regex.Matches(l_Ret_sStr, ",").Count
+            l_SelectionStart = pvsub_CaretPos(l_Ret_sStr, l_DigitsRight)
 
             '修正'　－１等の時
             If l_SelectionStart < 0 Then
-                ' Dropped characters can push the caret below zero.
+                ' Keeps the caret from going below zero.
                 l_SelectionStart = 0
             End If
 
-            ' The caret was shifted by the number of commas in the result, e.g. typing the fourth
+            ' The caret keeps the same digits to its right, e.g. typing the fourth
             ' digit of "1234" at the end gives "1,234" with caret 5.
             Me.SelectionStart = l_SelectionStart
         End If
@@ -341,6 +343,20 @@ Public Class NumericTextBox
         End If
     End Function
 
+    ''' <summary>
+    ''' Caret position in psText that leaves piDigitsRight digits to its right, placed before any separator.
+    ''' </summary>
+    Private Function pvsub_CaretPos(ByVal psText As String, ByVal piDigitsRight As Integer) As Integer
+        Dim p As Integer = psText.Length
+        Do While p > 0 AndAlso (piDigitsRight > 0 OrElse psText.Substring(p - 1, 1) = ",")
+            p = p - 1
+            If pvsub_MojiChk(psText.Substring(p, 1)) Then
+                piDigitsRight = piDigitsRight - 1
+            End If
+        Loop
+        Return p
+    End Function
+
     Private Function pvsub_HaniChk(ByVal psMoji As String) As Boolean
         ' An empty string counts as 0, so an empty box passes whenever 0 is within range.
         If psMoji = "" Then
@@ -348,7 +364,7 @@ Public Class NumericTextBox
         End If
 
         If IsNumeric(psMoji) Then
-            If CLng(psMoji) < pvlMin Or CLng(psMoji) > pvlMax Then
+            If CDec(psMoji) < pvlMin Or CDec(psMoji) > pvlMax Then
                 pvsub_HaniChk = False
             Else
                 pvsub_HaniChk = True
