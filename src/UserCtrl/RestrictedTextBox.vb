@@ -339,7 +339,7 @@ Public Class RestrictedTextBox
             If l_si > 0 And l_si < Me.MaxLength Then
                 ' The new Text passes through TextChanged, so the zeros survive only when ucNum is
                 ' True.
-                Me.Text = New String("0"c, Me.MaxLength - l_si) & Me.Text
+                Me.Text = New String("0"c, Me.MaxLength - l_si) & l_st
             End If
         End If
     End Sub
