@@ -431,6 +431,7 @@ Handles Me.CellLeave
     ''' <remarks>セルのカラーを編集カラーに変更する。</remarks>
     Protected Overrides Sub OnCellBeginEdit(ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs)
         MyBase.OnCellBeginEdit(e)
+        If e.Cancel Then Exit Sub
         ' The cell's own Style is saved before it is overwritten. If the cell had no back colour
         ' of its own this is Color.Empty, and restoring Empty returns it to its inherited style.
         pvoBeforeBackColor = Me.CurrentCell.Style.BackColor
@@ -972,6 +973,33 @@ Handles Me.CellLeave
                         .DrawRectangle(ip_Pen1, ip_Rect)
                         .DrawString(CStr(e.Value), e.CellStyle.Font, ip_Brush2, CSng(iFromColumn + ix), CSng(iToColumn + iHeigth2 + iy), StringFormat.GenericDefault)
                     End With
+
+                    ' The fill above also covers this column's part of the merged top tier, so
+                    ' that part is drawn again here, limited to this cell.
+                    For iK = 0 To pUnionHeaderCell.Count - 1
+                        If pUnionHeaderCell(iK) > 1 AndAlso iK <= iColumnIndex AndAlso iColumnIndex < iK + pUnionHeaderCell(iK) Then
+                            iJ = iK + pUnionHeaderCell(iK) - 1
+                            ip_String = CType(ihSecHeader(iJ), String)
+                            If ip_String Is Nothing OrElse ip_String = "" Then
+                                ip_String = ihFirstHeader(iJ)
+                            End If
+                            iwk_x = ihSecoundHead(iJ)
+                            For iCnt = iK To iColumnIndex - 1
+                                iFromColumn -= Columns(iCnt).Width
+                            Next
+                            ix = 0
+                            iy = 0
+                            iHeigth = e.Graphics.MeasureString(ip_String, e.CellStyle.Font).Width
+                            iwx = e.Graphics.MeasureString(ip_String, e.CellStyle.Font).Height
+                            pvsub_CellTextTuning(ix, iy, iHeigth, iwx, iwk_x, iHeigth2, pviHeaderAlignment)
+                            Dim oState As System.Drawing.Drawing2D.GraphicsState = e.Graphics.Save()
+                            e.Graphics.SetClip(e.CellBounds, System.Drawing.Drawing2D.CombineMode.Intersect)
+                            e.Graphics.DrawRectangle(ip_Pen1, New Rectangle(iFromColumn, iToColumn, iwk_x, iHeigth2 - 1))
+                            e.Graphics.DrawString(ip_String, e.CellStyle.Font, ip_Brush2, CSng(iFromColumn + ix), CSng(iToColumn + iy), StringFormat.GenericDefault)
+                            e.Graphics.Restore(oState)
+                            Exit For
+                        End If
+                    Next
                     e.Handled = True
                 End If
             End If
@@ -1877,7 +1905,7 @@ Handles Me.CellLeave
             ' that is already negative is left alone.
             If e.KeyChar = "-" Then
                 e.Handled = True
-                If Trim(.Text) = "" Then
+                If Trim(.Text) = "" OrElse Trim(.Text) = "." Then
                     pedble_1 = 0
                 Else
                     pedble_1 = .Text
@@ -2293,15 +2321,15 @@ Handles Me.CellLeave
                 CType(Me.DataGridView.EditingControl, DataGridViewMaskedTextBoxEditingControl)
 
             If ctl IsNot Nothing Then
-                ' A Nothing value becomes empty text.
-                ctl.Text = If(initialFormattedValue Is Nothing, "", initialFormattedValue.ToString)
-
                 ' Set the mask based on the Mask property of the associated column.
                 Dim column As DataGridViewMaskedTextBoxColumn = _
                     CType(Me.OwningColumn, DataGridViewMaskedTextBoxColumn)
                 If Not (column Is Nothing) Then
                     ctl.Mask = column.Mask
                 End If
+
+                ' A Nothing value becomes empty text.
+                ctl.Text = If(initialFormattedValue Is Nothing, "", initialFormattedValue.ToString)
             End If
 
         End Sub
