@@ -201,6 +201,7 @@ Public Class shogaiHyokaf01
                     '---------- 終了処理 ----------
                     poKanjaHoshuf01.pusub_End()
                     poKanjaHoshuf01.Close()
+                    poKanjaHoshuf01.Dispose()
 
                 Case 2
                     cmdShogaiHyokaBi.Focus()
@@ -379,6 +380,7 @@ Public Class shogaiHyokaf01
                     '---------- 終了処理 ----------
                     poHyokaOutputf01.pusub_End()
                     poHyokaOutputf01.Close()
+                    poHyokaOutputf01.Dispose()
 
                 Case 2
                     cmdEnd.Focus()
@@ -437,6 +439,7 @@ Public Class shogaiHyokaf01
         With poHyokaInputf01
             '---------- 初期処理 ----------
             If .pufnc_Start() = False Then
+                pvsJiShori = ""
                 .Close()
                 Exit Sub
             End If
@@ -464,6 +467,7 @@ Public Class shogaiHyokaf01
             '---------- 終了処理 ----------
             .pusub_End()
             .Close()
+            .Dispose()
 
         End With
     End Sub
@@ -477,6 +481,7 @@ Public Class shogaiHyokaf01
         With poHyokaInputf02
             '---------- 初期処理 ----------
             If .pufnc_Start() = False Then
+                pvsJiShori = ""
                 .Close()
                 Exit Sub
             End If
@@ -501,6 +506,7 @@ Public Class shogaiHyokaf01
 
             .pusub_End()
             .Close()
+            .Dispose()
 
         End With
     End Sub
@@ -514,6 +520,7 @@ Public Class shogaiHyokaf01
         With poHyokaInputf03
             '---------- 初期処理 ----------
             If .pufnc_Start() = False Then
+                pvsJiShori = ""
                 .Close()
                 Exit Sub
             End If
@@ -541,6 +548,7 @@ Public Class shogaiHyokaf01
             '---------- 終了処理 ----------
             .pusub_End()
             .Close()
+            .Dispose()
 
         End With
     End Sub
