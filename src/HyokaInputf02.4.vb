@@ -140,7 +140,6 @@ Partial Public Class HyokaInputf02
         Dim bln As Boolean = False
         Dim strSQL As String = ""
         Dim strSeibetsu As String = ""
-        Dim tsAge As TimeSpan
         '--調査年月日ﾁｪｯｸ
         If pvfnc_SelSwGet() = 2 Then
             If Not pvfnc_ChosaYmdChk() Then
@@ -212,11 +211,7 @@ Partial Public Class HyokaInputf02
 
                             '年齢計算
                             If IsDate(ucdBirthYmd.ucValueSeireki) AndAlso CDate(ucdBirthYmd.ucValueSeireki) < ucdChosaYmd.ucDateTimeValue Then
-                                tsAge = ucdChosaYmd.ucDateTimeValue.Subtract(ucdBirthYmd.ucDateTimeValue)
-                                ' The span's ticks are read as a date counted from year 1, so Year
-                                ' - 1 is the whole years elapsed. A span of exactly 365 days lands
-                                ' on year 2 and gives age 1. A span of 10 days gives age 0.
-                                ucnNenrei.Text = New DateTime(tsAge.Ticks).Year - 1
+                                ucnNenrei.Text = pvoComProc.pufnc_Nenrei(ucdBirthYmd.ucDateTimeValue, ucdChosaYmd.ucDateTimeValue)
                             Else
                                 ucnNenrei.Text = 0
                             End If

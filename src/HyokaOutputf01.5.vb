@@ -12,7 +12,6 @@ Partial Public Class HyokaOutputf01
         Dim viRow               As Integer
         Dim viMeisaiRow         As Integer
         Dim voMeisaiRow         As DataRow
-        Dim voTs                As TimeSpan
         Dim vsOutText           As String
 
         ' All coordinates below are millimetres. Lines reach x = 285, so the page must be at least
@@ -184,11 +183,7 @@ Partial Public Class HyokaOutputf01
                         ' A birth date on or after today prints an age of 0 instead of a negative
                         ' value.
                         If voMeisaiRow("birth_ymd") < Now() Then
-                            voTs = Now.Subtract(voMeisaiRow("birth_ymd"))
-                            ' The elapsed ticks are turned into a date counted from year 1, so
-                            ' Year - 1 gives completed years. For example, 30 years 2 months
-                            ' elapsed lands in year 31, which prints 30.
-                            viAge = (New Date(voTs.Ticks)).Year - 1
+                            viAge = pvoComProc.pufnc_Nenrei(voMeisaiRow("birth_ymd"), Now)
                         Else
                             viAge = 0
                         End If

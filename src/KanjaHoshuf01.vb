@@ -974,19 +974,9 @@ Public Class KanjaHoshuf01
 
                     'アクション:年齢計算実施
                     If Me.ucdBirthYmd.ucValue <> "" Then
-                        ' A birth date later than now would make the span negative, and New Date
-                        ' with negative ticks throws. In that case both ages fall back to 0
-                        ' instead.
+                        ' A birth date later than now gives both ages 0.
                         If Me.ucdBirthYmd.ucDateTimeValue <= Now() Then
-                            ' Now includes the time of day, so the span also counts the hours
-                            ' already elapsed today.
-                            Dim mdtDateSpan As TimeSpan = Now.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                            ' Adding the span's ticks to year 1 and subtracting 1 gives the number
-                            ' of whole years lived. Example: a span of 9,137 days ends six days
-                            ' into year 26, so the age shown is 25. A span under 365 days stays in
-                            ' year 1 and shows 0.
-                            Me.ucnNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                            Me.ucnNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Now)
 
                             '調査終了年月日が入力されていた場合は年齢を再計算する
                             If Me.ucdEndYmd.ucValue <> "" Then
@@ -996,9 +986,7 @@ Public Class KanjaHoshuf01
                                 If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
                                     ' The end age is recomputed together with the current age,
                                     ' because both depend on the birth date that just changed.
-                                    mdtDateSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                                    Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                                    Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                                 Else
                                     ' An end date earlier than the birth date shows 0 rather than
                                     ' a negative age.
@@ -1038,16 +1026,12 @@ Public Class KanjaHoshuf01
                         ' Going back to the sex panel recomputes the ages the same way as going
                         ' forward, but runs no date check.
                         If Me.ucdBirthYmd.ucDateTimeValue <= Now() Then
-                            Dim mdtDateSpan As TimeSpan = Now.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                            Me.ucnNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                            Me.ucnNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Now)
 
                             '調査終了年月日が入力されていた場合は年齢を再計算する
                             If Me.ucdEndYmd.ucValue <> "" Then
                                 If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
-                                    mdtDateSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                                    Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                                    Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                                 Else
                                     Me.ucnEndNenrei.Text = 0
                                 End If
@@ -1090,16 +1074,12 @@ Public Class KanjaHoshuf01
             ' Same age calculation as in the KeyDown paths. It runs whenever the field loses
             ' focus, so the ages follow the date even when focus leaves by mouse.
             If Me.ucdBirthYmd.ucDateTimeValue <= Now() Then
-                Dim mdtDateSpan As TimeSpan = Now.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                Me.ucnNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                Me.ucnNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Now)
 
                 '調査終了年月日が入力されていた場合は年齢を再計算する
                 If Me.ucdEndYmd.ucValue <> "" Then
                     If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
-                        mdtDateSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                        Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                        Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                     Else
                         Me.ucnEndNenrei.Text = 0
                     End If
@@ -1347,9 +1327,7 @@ Public Class KanjaHoshuf01
 
                         ' An end date earlier than the birth date gives an end age of 0.
                         If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
-                            Dim mdtDateSpan As TimeSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                            Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                            Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                         Else
                             Me.ucnEndNenrei.Text = 0
                         End If
@@ -1406,9 +1384,7 @@ Public Class KanjaHoshuf01
                                 If Me.ucdBirthYmd.ucValue <> "" Then
 
                                     If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
-                                        Dim mdtDateSpan As TimeSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                                        Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                                        Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                                     Else
                                         Me.ucnEndNenrei.Text = 0
                                     End If
@@ -1503,9 +1479,7 @@ Public Class KanjaHoshuf01
                         'アクション:年齢計算
                         If Me.ucdEndYmd.ucValue <> "" Then
                             If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
-                                Dim mdtDateSpan As TimeSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                                Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                                Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                             Else
                                 Me.ucnEndNenrei.Text = 0
                             End If
@@ -1538,9 +1512,7 @@ Public Class KanjaHoshuf01
                         'アクション:年齢計算
                         If Me.ucdEndYmd.ucValue <> "" Then
                             If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
-                                Dim mdtDateSpan As TimeSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                                Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                                Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                             Else
                                 Me.ucnEndNenrei.Text = 0
                             End If
@@ -1570,9 +1542,7 @@ Public Class KanjaHoshuf01
             If Me.ucdEndYmd.ucValue <> "" Then
                 If Me.ucdEndYmd.ucValue >= Me.ucdBirthYmd.ucValue Then
 
-                    Dim mdtDateSpan As TimeSpan = Me.ucdEndYmd.ucDateTimeValue.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                    Me.ucnEndNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                    Me.ucnEndNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Me.ucdEndYmd.ucDateTimeValue)
                 Else
 
                     Me.ucnEndNenrei.Text = 0
@@ -2085,10 +2055,7 @@ Public Class KanjaHoshuf01
 
                         '生年月日が入力されている場合は年齢を計算
                         If IsDate(Me.ucdBirthYmd.ucValueSeireki) Then
-                            ' Same year-count derivation as in pvsub_ucdBirthYmd_KeyDown.
-                            Dim mdtDateSpan As TimeSpan = Now.Subtract(Me.ucdBirthYmd.ucDateTimeValue)
-
-                            Me.ucnNenrei.Text = CDate(New Date(mdtDateSpan.Ticks)).Year - 1
+                            Me.ucnNenrei.Text = pvoComProc.pufnc_Nenrei(Me.ucdBirthYmd.ucDateTimeValue, Now)
                         Else
                             Me.ucnNenrei.Text = 0 '年齢
                         End If
