@@ -332,6 +332,7 @@ PROC_EXIT:
                 pviEdaNo = .pEdaNo
                 .pusub_End()
                 .Close()
+                .Dispose()
             End If
         End With
     End Sub
@@ -365,6 +366,7 @@ PROC_EXIT:
                 pviEdaNo = .pEdaNo
                 .pusub_End()
                 .Close()
+                .Dispose()
             End If
         End With
     End Sub
@@ -398,6 +400,7 @@ PROC_EXIT:
                 pviEdaNo = .BranchNo
                 .pusub_End()
                 .Close()
+                .Dispose()
             End If
         End With
     End Sub

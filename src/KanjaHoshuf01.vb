@@ -615,6 +615,7 @@ Public Class KanjaHoshuf01
 
                     'ｸﾗｽの解放
                     loKanjaSelf.Close()
+                    loKanjaSelf.Dispose()
 
                     '-----------------------------------
                     '   次項目へ移動キーアクション
