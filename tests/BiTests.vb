@@ -310,4 +310,21 @@ Public Class BiTests
         Assert.False(locked)
     End Sub
 
+    ' The day before the 75th birthday the patient is 74, and the standard values are those for 74.
+    <Fact>
+    Public Sub AgeOnTheDayBeforeABirthdayIsTheYearsCompleted()
+        TestEnv.Query("INSERT INTO tm_KanjaInfo (kanja_id, kanja_nm, kanja_kana, birth_ymd, seibetsu, end_kbn) VALUES ('A00003', '田中一郎', 'ﾀﾅｶｲﾁﾛｳ', '1951-06-10 00:00:00', '1', 0)")
+        TestEnv.Query("INSERT INTO tm_Standard VALUES ('BI', '1', 70, 74, 40.5, 30.5, 71, 0, 0, 0, 45, 35, 80, 0, 0, 0), ('BI', '1', 75, 79, 20.5, 10.5, 31, 0, 0, 0, 25, 15, 40, 0, 0, 0)")
+        Dim f As HyokaInputf01 = Bi()
+        Dim shown As String = ""
+        Run(f, Sub()
+                   f.ucdChosaYmd.ucDate = #6/9/2026#
+                   f.uctKanjaId.Text = "A00003"
+                   Click(f.cmdKanjaStart)
+                   shown = f.ucnNenrei.Text & " " & f.HyojunLabel1.Text
+                   Tool(f, 0)
+               End Sub, {DialogResult.Yes})
+        Assert.Equal("74 40.5", shown)
+    End Sub
+
 End Class
