@@ -197,6 +197,7 @@ Public Class OutputTests
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
         Dim messages As List(Of String) = Run(
             Sub()
+                TestEnv.Query("UPDATE tm_KanjaInfo SET shogaimei = '対""麻痺' WHERE kanja_id = '000002'")
                 Find()
                 _screen.cmdAllOn.PerformClick()
                 _screen.cmdAllOff.PerformClick()
@@ -217,6 +218,7 @@ Public Class OutputTests
         Assert.Equal({"2023", """脳梗塞""", """右片麻痺""", "2023/06/01", "68"}, first.Skip(5).Take(5))
         Assert.Equal({"45", "30", "75"}, first.Skip(25).Take(3))
         Assert.StartsWith("""000002"",2,""佐藤花子"",""女""", lines(2))
+        Assert.Contains(",""脊髄損傷"",""対""""麻痺"",", lines(2))
         Assert.EndsWith(",4,4,4,4,4,4,4,4,4,4,4,16,8,8,8,4,44", lines(2))
     End Sub
 
