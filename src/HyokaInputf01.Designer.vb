@@ -67,7 +67,7 @@ Partial Class HyokaInputf01
         Me.Label37 = New System.Windows.Forms.Label
         Me.tlpQPoint = New System.Windows.Forms.TableLayoutPanel
         Me.QuestionLabelQ010 = New System.Windows.Forms.Label
-        Me.Question5Label = New System.Windows.Forms.Label
+        Me.QuestionLabelQ051 = New System.Windows.Forms.Label
         Me.QuestionLabelQ060 = New System.Windows.Forms.Label
         Me.QuestionLabelQ070 = New System.Windows.Forms.Label
         Me.QuestionLabelQ050 = New System.Windows.Forms.Label
@@ -75,7 +75,7 @@ Partial Class HyokaInputf01
         Me.QuestionLabelQ030 = New System.Windows.Forms.Label
         Me.QuestionLabelQ040 = New System.Windows.Forms.Label
         Me.QuestionLabelQ120 = New System.Windows.Forms.Label
-        Me.Question12Label = New System.Windows.Forms.Label
+        Me.QuestionLabelQ121 = New System.Windows.Forms.Label
         Me.lblQ130 = New System.Windows.Forms.Label
         Me.lblQ110 = New System.Windows.Forms.Label
         Me.lblQ080 = New System.Windows.Forms.Label
@@ -831,7 +831,7 @@ Partial Class HyokaInputf01
         Me.tlpQPoint.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 6.659999!))
         Me.tlpQPoint.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 6.76!))
         Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ010, 0, 1)
-        Me.tlpQPoint.Controls.Add(Me.Question5Label, 5, 1)
+        Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ051, 5, 1)
         Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ060, 6, 1)
         Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ070, 7, 1)
         Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ050, 4, 1)
@@ -839,7 +839,7 @@ Partial Class HyokaInputf01
         Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ030, 2, 1)
         Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ040, 3, 1)
         Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ120, 12, 1)
-        Me.tlpQPoint.Controls.Add(Me.Question12Label, 13, 1)
+        Me.tlpQPoint.Controls.Add(Me.QuestionLabelQ121, 13, 1)
         Me.tlpQPoint.Controls.Add(Me.lblQ130, 14, 1)
         Me.tlpQPoint.Controls.Add(Me.lblQ110, 11, 1)
         Me.tlpQPoint.Controls.Add(Me.lblQ080, 8, 1)
@@ -881,18 +881,18 @@ Partial Class HyokaInputf01
         Me.QuestionLabelQ010.Tag = "CL"
         Me.QuestionLabelQ010.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Question5Label
+        'QuestionLabelQ051
         '
-        Me.Question5Label.BackColor = System.Drawing.SystemColors.Window
-        Me.Question5Label.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Question5Label.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Question5Label.Location = New System.Drawing.Point(301, 21)
-        Me.Question5Label.Margin = New System.Windows.Forms.Padding(0)
-        Me.Question5Label.Name = "lblQ051"
-        Me.Question5Label.Size = New System.Drawing.Size(59, 19)
-        Me.Question5Label.TabIndex = 36
-        Me.Question5Label.Tag = "CL"
-        Me.Question5Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.QuestionLabelQ051.BackColor = System.Drawing.SystemColors.Window
+        Me.QuestionLabelQ051.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.QuestionLabelQ051.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.QuestionLabelQ051.Location = New System.Drawing.Point(301, 21)
+        Me.QuestionLabelQ051.Margin = New System.Windows.Forms.Padding(0)
+        Me.QuestionLabelQ051.Name = "lblQ051"
+        Me.QuestionLabelQ051.Size = New System.Drawing.Size(59, 19)
+        Me.QuestionLabelQ051.TabIndex = 36
+        Me.QuestionLabelQ051.Tag = "CL"
+        Me.QuestionLabelQ051.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'QuestionLabelQ060
         '
@@ -985,18 +985,18 @@ Partial Class HyokaInputf01
         Me.QuestionLabelQ120.Tag = "CL"
         Me.QuestionLabelQ120.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Question12Label
+        'QuestionLabelQ121
         '
-        Me.Question12Label.BackColor = System.Drawing.SystemColors.Window
-        Me.Question12Label.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Question12Label.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Question12Label.Location = New System.Drawing.Point(781, 21)
-        Me.Question12Label.Margin = New System.Windows.Forms.Padding(0)
-        Me.Question12Label.Name = "lblQ121"
-        Me.Question12Label.Size = New System.Drawing.Size(59, 19)
-        Me.Question12Label.TabIndex = 28
-        Me.Question12Label.Tag = "CL"
-        Me.Question12Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.QuestionLabelQ121.BackColor = System.Drawing.SystemColors.Window
+        Me.QuestionLabelQ121.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.QuestionLabelQ121.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.QuestionLabelQ121.Location = New System.Drawing.Point(781, 21)
+        Me.QuestionLabelQ121.Margin = New System.Windows.Forms.Padding(0)
+        Me.QuestionLabelQ121.Name = "lblQ121"
+        Me.QuestionLabelQ121.Size = New System.Drawing.Size(59, 19)
+        Me.QuestionLabelQ121.TabIndex = 28
+        Me.QuestionLabelQ121.Tag = "CL"
+        Me.QuestionLabelQ121.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lblQ130
         '

@@ -11,7 +11,7 @@ Partial Public Class HyokaInputf01
         QuestionLabelQ030.BackColor = System.Drawing.SystemColors.Window
         QuestionLabelQ040.BackColor = System.Drawing.SystemColors.Window
         QuestionLabelQ050.BackColor = System.Drawing.SystemColors.Window
-        Question5Label.BackColor = System.Drawing.SystemColors.Window
+        QuestionLabelQ051.BackColor = System.Drawing.SystemColors.Window
         QuestionLabelQ060.BackColor = System.Drawing.SystemColors.Window
         QuestionLabelQ070.BackColor = System.Drawing.SystemColors.Window
         lblQ080.BackColor = System.Drawing.SystemColors.Window
@@ -19,7 +19,7 @@ Partial Public Class HyokaInputf01
         QuestionLabelQ100.BackColor = System.Drawing.SystemColors.Window
         lblQ110.BackColor = System.Drawing.SystemColors.Window
         QuestionLabelQ120.BackColor = System.Drawing.SystemColors.Window
-        Question12Label.BackColor = System.Drawing.SystemColors.Window
+        QuestionLabelQ121.BackColor = System.Drawing.SystemColors.Window
         lblQ130.BackColor = System.Drawing.SystemColors.Window
 
         ' An empty code or "Q000" only clears the highlighting, and pvsQNext keeps its previous
@@ -466,10 +466,10 @@ Partial Public Class HyokaInputf01
                     pvsub_InputCtrl(20)
 
                     With ucHyokaInputf011
-                        .Question000Panel.Focus()
+                        .pnlKaiQ000.Focus()
                         pvsQNext = "cmdQ010"
                         ' Substring(3, 4) of "cmdQ010" is "Q010", so the panel "pnlKaiQ010" inside
-                        ' ucHyokaInputf011 receives focus after Question000Panel. The last Focus
+                        ' ucHyokaInputf011 receives focus after pnlKaiQ000. The last Focus
                         ' call in this branch decides where focus finally rests.
                         .Controls("pnlKai" & pvsQNext.Substring(3, 4)).Focus()
 
@@ -551,7 +551,7 @@ Partial Public Class HyokaInputf01
                             End If
 
                             With ucHyokaInputf011
-                                .Question000Panel.Focus()
+                                .pnlKaiQ000.Focus()
                                 pvsQNext = "cmdQ010"
                                 .Controls("pnlKai" & pvsQNext.Substring(3, 4)).Focus()
 
@@ -568,7 +568,7 @@ Partial Public Class HyokaInputf01
 
                             '前の画面のキー名を設定
                             With Me.ucHyokaInputf011
-                                .Question000Panel.Focus()
+                                .pnlKaiQ000.Focus()
                                 pvsQNext = "cmdQ010"
                                 .Controls("pnlKai" & pvsQNext.Substring(3, 4)).Focus()
 
@@ -625,7 +625,7 @@ Partial Public Class HyokaInputf01
 
                             '前の画面のキー名を設定
                             With Me.ucHyokaInputf011
-                                .Question000Panel.Focus()
+                                .pnlKaiQ000.Focus()
                                 pvsQNext = "cmdQ010"
                                 .Controls("pnlKai" & pvsQNext.Substring(3, 4)).Focus()
 

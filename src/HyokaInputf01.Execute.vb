@@ -105,8 +105,8 @@ Partial Public Class HyokaInputf01
                 ' Only q051 and q121 fall back to 0 when the text is not numeric, such as an empty
                 ' label. The other score labels go straight through CInt, which throws on
                 ' non-numeric text and ends in the Catch below.
-                If IsNumeric(Me.Question5Label.Text) Then
-                    .Parameters("@q051").Value = CInt(Me.Question5Label.Text)
+                If IsNumeric(Me.QuestionLabelQ051.Text) Then
+                    .Parameters("@q051").Value = CInt(Me.QuestionLabelQ051.Text)
                 Else
                     .Parameters("@q051").Value = 0
                 End If
@@ -117,8 +117,8 @@ Partial Public Class HyokaInputf01
                 .Parameters("@q100").Value = CInt(Me.QuestionLabelQ100.Text)
                 .Parameters("@q110").Value = CInt(Me.lblQ110.Text)
                 .Parameters("@q120").Value = CInt(Me.QuestionLabelQ120.Text)
-                If IsNumeric(Me.Question12Label.Text) Then
-                    .Parameters("@q121").Value = CInt(Me.Question12Label.Text)
+                If IsNumeric(Me.QuestionLabelQ121.Text) Then
+                    .Parameters("@q121").Value = CInt(Me.QuestionLabelQ121.Text)
                 Else
                     .Parameters("@q121").Value = 0
                 End If
@@ -267,8 +267,8 @@ Partial Public Class HyokaInputf01
                 .Parameters("@q050").Value = CInt(Me.QuestionLabelQ050.Text)
                 ' Only q051 and q121 fall back to 0 for non-numeric text. Every other label must
                 ' hold a number, or CInt throws and the update is reported as a system error.
-                If IsNumeric(Me.Question5Label.Text) Then
-                    .Parameters("@q051").Value = CInt(Me.Question5Label.Text)
+                If IsNumeric(Me.QuestionLabelQ051.Text) Then
+                    .Parameters("@q051").Value = CInt(Me.QuestionLabelQ051.Text)
                 Else
                     .Parameters("@q051").Value = 0
                 End If
@@ -279,8 +279,8 @@ Partial Public Class HyokaInputf01
                 .Parameters("@q100").Value = CInt(Me.QuestionLabelQ100.Text)
                 .Parameters("@q110").Value = CInt(Me.lblQ110.Text)
                 .Parameters("@q120").Value = CInt(Me.QuestionLabelQ120.Text)
-                If IsNumeric(Me.Question12Label.Text) Then
-                    .Parameters("@q121").Value = CInt(Me.Question12Label.Text)
+                If IsNumeric(Me.QuestionLabelQ121.Text) Then
+                    .Parameters("@q121").Value = CInt(Me.QuestionLabelQ121.Text)
                 Else
                     .Parameters("@q121").Value = 0
                 End If

@@ -78,7 +78,7 @@ Partial Class HyokaInputf01
     Friend WithEvents MeasureLabelM121 As System.Windows.Forms.Label
     Friend WithEvents MeasureLabelM130 As System.Windows.Forms.Label
     Friend WithEvents QuestionLabelQ010 As System.Windows.Forms.Label
-    Friend WithEvents Question5Label As System.Windows.Forms.Label
+    Friend WithEvents QuestionLabelQ051 As System.Windows.Forms.Label
     Friend WithEvents QuestionLabelQ060 As System.Windows.Forms.Label
     Friend WithEvents QuestionLabelQ070 As System.Windows.Forms.Label
     Friend WithEvents QuestionLabelQ050 As System.Windows.Forms.Label
@@ -86,6 +86,6 @@ Partial Class HyokaInputf01
     Friend WithEvents QuestionLabelQ030 As System.Windows.Forms.Label
     Friend WithEvents QuestionLabelQ040 As System.Windows.Forms.Label
     Friend WithEvents QuestionLabelQ120 As System.Windows.Forms.Label
-    Friend WithEvents Question12Label As System.Windows.Forms.Label
+    Friend WithEvents QuestionLabelQ121 As System.Windows.Forms.Label
 
 End Class

@@ -75,7 +75,7 @@ Partial Public Class HyokaInputf01
                                     ' branch number and enabled the details. The questionnaire
                                     ' pointer is reset to Q010, and its panel is focused before
                                     ' focus moves to the disease name.
-                                    .Question000Panel.Focus()
+                                    .pnlKaiQ000.Focus()
                                     pvsQNext = "cmdQ010"
                                     ' Characters 3 to 6 of "cmdQ010" give "Q010", so the panel
                                     ' looked up is "pnlKaiQ010". Controls("name") searches only
@@ -106,7 +106,7 @@ Partial Public Class HyokaInputf01
                                     Call pvsub_InputCtrl(20)
                                     '   質問事項一覧Enter設定
                                     With Me.ucHyokaInputf011
-                                        .Question000Panel.Focus()
+                                        .pnlKaiQ000.Focus()
                                         pvsQNext = "cmdQ010"
                                         ' This is the same reset as in add mode, so the
                                         ' next-question key starts from Q010 whichever way the
@@ -494,7 +494,7 @@ Partial Public Class HyokaInputf01
                     '   前ｺﾝﾄﾛｰﾙ格納
                     With ucHyokaInputf011
                         '質問一覧のパネルにコントロールを移す
-                        Call .Question000Panel.Focus()
+                        Call .pnlKaiQ000.Focus()
 
                         '選択されているオプションボタンにコントロールを移す
                         If .optQ010_2.Checked = True Then
@@ -515,7 +515,7 @@ Partial Public Class HyokaInputf01
                     '------------------------------
                     '質問一覧にコントロール移動
                     With ucHyokaInputf011
-                        Call .Question000Panel.Focus()
+                        Call .pnlKaiQ000.Focus()
 
                         '選択されているオプションボタンにコントロールを移す
                         If .optQ010_2.Checked = True Then
@@ -559,7 +559,7 @@ Partial Public Class HyokaInputf01
                     ' questionnaire is entered.
                     With ucHyokaInputf011
                         '質問一覧のパネルにコントロールを移す
-                        Call .Question000Panel.Focus()
+                        Call .pnlKaiQ000.Focus()
                         'そのコントロールのパネルにコントロールを移す
                         Call CType(.Controls("pnlKai" & sSender), Panel).Focus()
                         'そのコントロールにコントロールを移す
@@ -582,7 +582,7 @@ Partial Public Class HyokaInputf01
 
         With ucHyokaInputf011
             '質問一覧のパネルにコントロールを移す
-            Call .Question000Panel.Focus()
+            Call .pnlKaiQ000.Focus()
 
             ' pvsQNext holds a button name, not a panel name. The panel is found from its
             ' characters 3 to 6.
@@ -1011,8 +1011,8 @@ Partial Public Class HyokaInputf01
                 Call .ucHyokaInputf011.pusub_OptReadOnly(False)
             End If
             '問診事項
-            Question5Label.Text = "-"
-            Question12Label.Text = "-"
+            QuestionLabelQ051.Text = "-"
+            QuestionLabelQ121.Text = "-"
             '集計結果
             PageLabel1.Text = CStr(0)
             PageLabel2.Text = CStr(0)
@@ -1026,7 +1026,7 @@ Partial Public Class HyokaInputf01
             ' The pointer and the focused panel are reset together, so the next-question key
             ' starts again at Q010.
             pvsQNext = "cmdQ010"
-            Call .ucHyokaInputf011.Question000Panel.Focus()
+            Call .ucHyokaInputf011.pnlKaiQ000.Focus()
             Call CType(.ucHyokaInputf011.Controls("pnlKai" & pvsQNext.Substring(3, 4)), Panel).Focus()
             ' Every question label goes back to the window colour, replacing any colour set
             ' earlier.
@@ -1035,7 +1035,7 @@ Partial Public Class HyokaInputf01
             QuestionLabelQ030.BackColor = System.Drawing.SystemColors.Window
             QuestionLabelQ040.BackColor = System.Drawing.SystemColors.Window
             QuestionLabelQ050.BackColor = System.Drawing.SystemColors.Window
-            Question5Label.BackColor = System.Drawing.SystemColors.Window
+            QuestionLabelQ051.BackColor = System.Drawing.SystemColors.Window
             QuestionLabelQ060.BackColor = System.Drawing.SystemColors.Window
             QuestionLabelQ070.BackColor = System.Drawing.SystemColors.Window
             lblQ080.BackColor = System.Drawing.SystemColors.Window
@@ -1043,7 +1043,7 @@ Partial Public Class HyokaInputf01
             QuestionLabelQ100.BackColor = System.Drawing.SystemColors.Window
             lblQ110.BackColor = System.Drawing.SystemColors.Window
             QuestionLabelQ120.BackColor = System.Drawing.SystemColors.Window
-            Question12Label.BackColor = System.Drawing.SystemColors.Window
+            QuestionLabelQ121.BackColor = System.Drawing.SystemColors.Window
             lblQ130.BackColor = System.Drawing.SystemColors.Window
         End With
     End Sub

@@ -84,7 +84,7 @@ Partial Public Class HyokaInputf01
                 Case "Q050"
                     QuestionLabelQ050.Text = psPoint
                 Case "Q051"
-                    Question5Label.Text = psPoint
+                    QuestionLabelQ051.Text = psPoint
                 Case "Q060"
                     QuestionLabelQ060.Text = psPoint
                 Case "Q070"
@@ -100,7 +100,7 @@ Partial Public Class HyokaInputf01
                 Case "Q120"
                     QuestionLabelQ120.Text = psPoint
                 Case "Q121"
-                    Question12Label.Text = psPoint
+                    QuestionLabelQ121.Text = psPoint
                 Case "Q130"
                     lblQ130.Text = psPoint
             End Select
@@ -125,8 +125,8 @@ Partial Public Class HyokaInputf01
         If IsNumeric(QuestionLabelQ050.Text) Then
             p1 = p1 + CInt(QuestionLabelQ050.Text)
         End If
-        If IsNumeric(Question5Label.Text) Then
-            p1 = p1 + CInt(Question5Label.Text)
+        If IsNumeric(QuestionLabelQ051.Text) Then
+            p1 = p1 + CInt(QuestionLabelQ051.Text)
         End If
         If IsNumeric(QuestionLabelQ060.Text) Then
             p1 = p1 + CInt(QuestionLabelQ060.Text)
@@ -153,8 +153,8 @@ Partial Public Class HyokaInputf01
         If IsNumeric(QuestionLabelQ120.Text) Then
             p2 = p2 + CInt(QuestionLabelQ120.Text)
         End If
-        If IsNumeric(Question12Label.Text) Then
-            p2 = p2 + CInt(Question12Label.Text)
+        If IsNumeric(QuestionLabelQ121.Text) Then
+            p2 = p2 + CInt(QuestionLabelQ121.Text)
         End If
         If IsNumeric(lblQ130.Text) Then
             p2 = p2 + CInt(lblQ130.Text)

@@ -229,10 +229,10 @@ Partial Class HyokaInputf011
         Me.pnlKaiQ080 = New System.Windows.Forms.Panel
         Me.pnlKaiQ090 = New System.Windows.Forms.Panel
         Me.pnlKaiQ100 = New System.Windows.Forms.Panel
-        Me.Question110Panel = New System.Windows.Forms.Panel
-        Me.Question120Panel = New System.Windows.Forms.Panel
-        Me.Question121Panel = New System.Windows.Forms.Panel
-        Me.Question000Panel = New System.Windows.Forms.Panel
+        Me.pnlKaiQ110 = New System.Windows.Forms.Panel
+        Me.pnlKaiQ120 = New System.Windows.Forms.Panel
+        Me.pnlKaiQ121 = New System.Windows.Forms.Panel
+        Me.pnlKaiQ000 = New System.Windows.Forms.Panel
         Me.Q010PanelLayout.SuspendLayout()
         Me.tlpGuideQ010.SuspendLayout()
         Me.Q010Layout.SuspendLayout()

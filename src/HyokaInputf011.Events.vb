@@ -74,9 +74,9 @@ Partial Public Class HyokaInputf011
     ''' still reported.
     ''' </summary>
     Private Sub k_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-    Handles Question000Panel.GotFocus, pnlKaiQ010.GotFocus, pnlKaiQ020.GotFocus, pnlKaiQ030.GotFocus, pnlKaiQ040.GotFocus, _
+    Handles pnlKaiQ000.GotFocus, pnlKaiQ010.GotFocus, pnlKaiQ020.GotFocus, pnlKaiQ030.GotFocus, pnlKaiQ040.GotFocus, _
             pnlKaiQ050.GotFocus, pnlKaiQ051.GotFocus, pnlKaiQ060.GotFocus, pnlKaiQ070.GotFocus, pnlKaiQ080.GotFocus, _
-            pnlKaiQ090.GotFocus, pnlKaiQ100.GotFocus, Question110Panel.GotFocus, Question120Panel.GotFocus, Question121Panel.GotFocus, _
+            pnlKaiQ090.GotFocus, pnlKaiQ100.GotFocus, pnlKaiQ110.GotFocus, pnlKaiQ120.GotFocus, pnlKaiQ121.GotFocus, _
             pnlKaiQ130.GotFocus
 
         ' Panel keys are the four characters from index 6, so "pnlKaiQ010" gives "Q010". A sender
@@ -275,13 +275,13 @@ Partial Public Class HyokaInputf011
                     End If
 
                 ' Going back, two panels are focused in turn before the option: the one before the
-                ' target, then the target's own. For Q020 the first is Question000Panel. Each
+                ' target, then the target's own. For Q020 the first is pnlKaiQ000. Each
                 ' panel that takes focus raises puEvtGetFocus through k_GotFocus, so one ↑ press
                 ' can report up to three keys, with the option's key last.
                 Case enmCtrlTreatment.ctKeyDown
                     '↑
 
-                    Question000Panel.Focus()
+                    pnlKaiQ000.Focus()
                     pnlKaiQ010.Focus()
                     For Each objCtl In Q010Layout.Controls
                         'ラジオボタンのみ処理

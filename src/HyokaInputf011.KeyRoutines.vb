@@ -81,7 +81,7 @@ Partial Public Class HyokaInputf011
         Dim i_mode As Byte : i_mode = 0
 
         If piKeyValue = Keys.Enter Then
-            Question110Panel.Focus()
+            pnlKaiQ110.Focus()
             For Each ic_ctrl In tlpQ110.Controls
                 If TypeOf ic_ctrl Is RadioButton Then
                     If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -96,7 +96,7 @@ Partial Public Class HyokaInputf011
         Else
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case KEY_INPUT_RET.enmNT
-                    Question110Panel.Focus()
+                    pnlKaiQ110.Focus()
                     For Each ic_ctrl In tlpQ110.Controls
                         If TypeOf ic_ctrl Is RadioButton Then
                             If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -134,7 +134,7 @@ Partial Public Class HyokaInputf011
         Dim i_mode As Byte : i_mode = 0
 
         If piKeyValue = Keys.Enter Then
-            Question120Panel.Focus()
+            pnlKaiQ120.Focus()
             For Each ic_ctrl In tlpQ120.Controls
                 If TypeOf ic_ctrl Is RadioButton Then
                     If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -149,7 +149,7 @@ Partial Public Class HyokaInputf011
         Else
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case KEY_INPUT_RET.enmNT
-                    Question120Panel.Focus()
+                    pnlKaiQ120.Focus()
                     For Each ic_ctrl In tlpQ120.Controls
                         If TypeOf ic_ctrl Is RadioButton Then
                             If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -187,7 +187,7 @@ Partial Public Class HyokaInputf011
         Dim i_mode As Byte : i_mode = 0
 
         If piKeyValue = Keys.Enter Then
-            Question121Panel.Focus()
+            pnlKaiQ121.Focus()
             For Each ic_ctrl In tlpQ121.Controls
                 If TypeOf ic_ctrl Is RadioButton Then
                     If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -202,7 +202,7 @@ Partial Public Class HyokaInputf011
         Else
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case KEY_INPUT_RET.enmNT
-                    Question121Panel.Focus()
+                    pnlKaiQ121.Focus()
                     For Each ic_ctrl In tlpQ121.Controls
                         If TypeOf ic_ctrl Is RadioButton Then
                             If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -216,7 +216,7 @@ Partial Public Class HyokaInputf011
                     End If
                 Case KEY_INPUT_RET.enmBT
                     pnlKaiQ100.Focus()
-                    Question110Panel.Focus()
+                    pnlKaiQ110.Focus()
                     For Each ic_ctrl In tlpQ110.Controls
                         If TypeOf ic_ctrl Is RadioButton Then
                             If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -268,8 +268,8 @@ Partial Public Class HyokaInputf011
                         optQ130_0.Focus()
                     End If
                 Case KEY_INPUT_RET.enmBT
-                    Question110Panel.Focus()
-                    Question120Panel.Focus()
+                    pnlKaiQ110.Focus()
+                    pnlKaiQ120.Focus()
                     For Each ic_ctrl In tlpQ120.Controls
                         If TypeOf ic_ctrl Is RadioButton Then
                             If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -302,8 +302,8 @@ Partial Public Class HyokaInputf011
                 Case KEY_INPUT_RET.enmNT
                     RaiseEvent puEvtKeyDown(piKeyValue, pbShift)
                 Case KEY_INPUT_RET.enmBT
-                    Question120Panel.Focus()
-                    Question121Panel.Focus()
+                    pnlKaiQ120.Focus()
+                    pnlKaiQ121.Focus()
                     For Each ic_ctrl In tlpQ121.Controls
                         If TypeOf ic_ctrl Is RadioButton Then
                             If CType(ic_ctrl, RadioButton).Checked = True Then
@@ -330,7 +330,7 @@ Partial Public Class HyokaInputf011
 
         ' Focus is parked on the first group's panel before the buttons are cleared, and it stays
         ' there after this method returns.
-        Question000Panel.Focus()
+        pnlKaiQ000.Focus()
 
         For Each oIDataObj In Q010Layout.Controls
             ' Matches on the exact type name, so a subclass of RadioButton would be skipped here.

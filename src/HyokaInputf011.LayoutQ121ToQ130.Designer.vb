@@ -580,47 +580,47 @@ Partial Class HyokaInputf011
         Me.pnlKaiQ100.Size = New System.Drawing.Size(25, 0)
         Me.pnlKaiQ100.TabIndex = 39
         '
-        'Question110Panel
+        'pnlKaiQ110
         '
-        Me.Question110Panel.Location = New System.Drawing.Point(0, 3240)
-        Me.Question110Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Question110Panel.Name = "pnlKaiQ110"
-        Me.Question110Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Question110Panel.TabIndex = 40
+        Me.pnlKaiQ110.Location = New System.Drawing.Point(0, 3240)
+        Me.pnlKaiQ110.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ110.Name = "pnlKaiQ110"
+        Me.pnlKaiQ110.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ110.TabIndex = 40
         '
-        'Question120Panel
+        'pnlKaiQ120
         '
-        Me.Question120Panel.Location = New System.Drawing.Point(0, 3510)
-        Me.Question120Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Question120Panel.Name = "pnlKaiQ120"
-        Me.Question120Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Question120Panel.TabIndex = 41
+        Me.pnlKaiQ120.Location = New System.Drawing.Point(0, 3510)
+        Me.pnlKaiQ120.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ120.Name = "pnlKaiQ120"
+        Me.pnlKaiQ120.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ120.TabIndex = 41
         '
-        'Question121Panel
+        'pnlKaiQ121
         '
-        Me.Question121Panel.Location = New System.Drawing.Point(0, 3780)
-        Me.Question121Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Question121Panel.Name = "pnlKaiQ121"
-        Me.Question121Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Question121Panel.TabIndex = 42
+        Me.pnlKaiQ121.Location = New System.Drawing.Point(0, 3780)
+        Me.pnlKaiQ121.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ121.Name = "pnlKaiQ121"
+        Me.pnlKaiQ121.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ121.TabIndex = 42
         '
-        'Question000Panel
+        'pnlKaiQ000
         '
-        Me.Question000Panel.Location = New System.Drawing.Point(0, 0)
-        Me.Question000Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Question000Panel.Name = "pnlKaiQ000"
-        Me.Question000Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Question000Panel.TabIndex = 34
+        Me.pnlKaiQ000.Location = New System.Drawing.Point(0, 0)
+        Me.pnlKaiQ000.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ000.Name = "pnlKaiQ000"
+        Me.pnlKaiQ000.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ000.TabIndex = 34
         '
         'HyokaInputf011
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.Controls.Add(Me.Question000Panel)
-        Me.Controls.Add(Me.Question121Panel)
-        Me.Controls.Add(Me.Question120Panel)
-        Me.Controls.Add(Me.Question110Panel)
+        Me.Controls.Add(Me.pnlKaiQ000)
+        Me.Controls.Add(Me.pnlKaiQ121)
+        Me.Controls.Add(Me.pnlKaiQ120)
+        Me.Controls.Add(Me.pnlKaiQ110)
         Me.Controls.Add(Me.pnlKaiQ100)
         Me.Controls.Add(Me.pnlKaiQ090)
         Me.Controls.Add(Me.pnlKaiQ080)

@@ -45,10 +45,10 @@ Partial Public Class HyokaInputf011
     ''' Q110, Q120 and Q121 also have Question-prefixed panels besides their pnl-prefixed ones. Both
     ''' names refer to different fields, so editing the wrong one leaves the other unchanged.
     ''' </summary>
-    Friend WithEvents Question110Panel As System.Windows.Forms.Panel
-    Friend WithEvents Question120Panel As System.Windows.Forms.Panel
-    Friend WithEvents Question121Panel As System.Windows.Forms.Panel
-    Friend WithEvents Question000Panel As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ110 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ120 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ121 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ000 As System.Windows.Forms.Panel
     Friend WithEvents Question020Layout As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents optQ020_0 As System.Windows.Forms.RadioButton
     Friend WithEvents optQ020_2 As System.Windows.Forms.RadioButton

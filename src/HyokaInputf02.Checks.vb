@@ -47,7 +47,7 @@ Partial Public Class HyokaInputf02
         StandardHighLabelGroup.Text = ""
         pvsQNext = "cmdQ010"
         ' The question-0 answer panel takes focus first, then the panel for pvsQNext.
-        ucHyokaInputf021.AnswerPanelQ000.Focus()
+        ucHyokaInputf021.KaiQuestion000Panel.Focus()
         ' The control name is built from pvsQNext: "cmdQ010".Substring(3, 4) gives "Q010", so the
         ' panel focused is "pnlKaiQ010". A pvsQNext shorter than 7 characters makes Substring
         ' throw. A name with no matching control makes the cast give Nothing, and Focus then

@@ -98,7 +98,7 @@ Partial Public Class HyokaInputf02
 
         pvsub_InputCtrl(20)
         With Me.ucHyokaInputf021
-            .AnswerPanelQ000.Focus()
+            .KaiQuestion000Panel.Focus()
             pvsQNext = "cmdQ010"
             CType(.Controls.Item("pnlKai" & pvsQNext.Substring(3, 4)), Panel).Focus()
         End With
@@ -616,7 +616,7 @@ Partial Public Class HyokaInputf02
 
                         '第1問へ移動
                         With Me.ucHyokaInputf021
-                            .AnswerPanelQ000.Focus()
+                            .KaiQuestion000Panel.Focus()
                             ' Resetting pvsQNext to cmdQ010 makes the next cmdQNext press move to
                             ' Q020. Substring(3, 4) of "cmdQ010" is "Q010", so the panel focused
                             ' is pnlKaiQ010.
@@ -649,7 +649,7 @@ Partial Public Class HyokaInputf02
 
                             '第1問へ移動
                             With Me.ucHyokaInputf021
-                                .AnswerPanelQ000.Focus()
+                                .KaiQuestion000Panel.Focus()
                                 pvsQNext = "cmdQ010"
                                 CType(.Controls.Item("pnlKai" & pvsQNext.Substring(3, 4)), Panel).Focus()
                             End With
@@ -1054,7 +1054,7 @@ Partial Public Class HyokaInputf02
             Select Case pvoComInp.pufnc_FctrlTreatGet(Me, piKeyValue, pbShift)
                 Case enmFctrlTreat.Enter
                     '判断時チェックした問Ｑへ
-                    .AnswerPanelQ000.Focus()
+                    .KaiQuestion000Panel.Focus()
                     ' Option 3 is tested first, then 2, then 1, so if more than one were checked
                     ' the highest wins. With none of them checked, option 0 gets checked, so
                     ' entering the questions records an answer for Q010 even without a choice.
@@ -1076,7 +1076,7 @@ Partial Public Class HyokaInputf02
 
                 ' Shift+Tab behaves the same as Enter here, including checking option 0.
                 Case enmFctrlTreat.ShiftTab
-                    .AnswerPanelQ000.Focus()
+                    .KaiQuestion000Panel.Focus()
                     If .optQ010_3.Checked = True Then
                         .optQ010_3.Focus()
                     Else
@@ -1129,7 +1129,7 @@ Partial Public Class HyokaInputf02
         Select Case pvoComInp.pufnc_FctrlTreatGet(Me, piKeyValue, pbShift)
             Case enmFctrlTreat.Enter
                 With Me.ucHyokaInputf021
-                    .AnswerPanelQ000.Focus()
+                    .KaiQuestion000Panel.Focus()
                     CType(.Controls.Item("pnlKai" & vsPanelSylable), Panel).Focus()
                 End With
                 ' Focus ends back on the pressed button. The panel is only focused in passing.
@@ -1160,9 +1160,9 @@ Partial Public Class HyokaInputf02
                         ByVal pbShift As Boolean _
                     )
         With Me.ucHyokaInputf021
-            ' AnswerPanelQ000 takes focus before the target panel, the same order used at every
+            ' KaiQuestion000Panel takes focus before the target panel, the same order used at every
             ' entry into the question area here.
-            .AnswerPanelQ000.Focus()
+            .KaiQuestion000Panel.Focus()
             ' Steps from Q010 to Q150 in tens. Q150 maps to itself, so further presses stay on the
             ' last panel. A value not listed is kept as it is.
             Select Case pvsQNext

@@ -139,9 +139,9 @@ Partial Class HyokaInputf021
         Me.KaiQuestion100Panel = New System.Windows.Forms.Panel
         Me.KaiQuestion110Panel = New System.Windows.Forms.Panel
         Me.KaiQuestion120Panel = New System.Windows.Forms.Panel
-        Me.AnswerPanelQ130 = New System.Windows.Forms.Panel
-        Me.AnswerPanelQ140 = New System.Windows.Forms.Panel
-        Me.AnswerPanelQ000 = New System.Windows.Forms.Panel
+        Me.KaiQuestion130Panel = New System.Windows.Forms.Panel
+        Me.KaiQuestion140Panel = New System.Windows.Forms.Panel
+        Me.KaiQuestion000Panel = New System.Windows.Forms.Panel
         Me.Question010PanelTable.SuspendLayout()
         Me.Question010Table.SuspendLayout()
         Me.Question010Panel.SuspendLayout()
@@ -2040,38 +2040,38 @@ Partial Class HyokaInputf021
         Me.KaiQuestion120Panel.Size = New System.Drawing.Size(25, 0)
         Me.KaiQuestion120Panel.TabIndex = 40
         '
-        'AnswerPanelQ130
+        'KaiQuestion130Panel
         '
-        Me.AnswerPanelQ130.Location = New System.Drawing.Point(0, 3510)
-        Me.AnswerPanelQ130.Margin = New System.Windows.Forms.Padding(0)
-        Me.AnswerPanelQ130.Name = "pnlKaiQ130"
-        Me.AnswerPanelQ130.Size = New System.Drawing.Size(25, 0)
-        Me.AnswerPanelQ130.TabIndex = 41
+        Me.KaiQuestion130Panel.Location = New System.Drawing.Point(0, 3510)
+        Me.KaiQuestion130Panel.Margin = New System.Windows.Forms.Padding(0)
+        Me.KaiQuestion130Panel.Name = "pnlKaiQ130"
+        Me.KaiQuestion130Panel.Size = New System.Drawing.Size(25, 0)
+        Me.KaiQuestion130Panel.TabIndex = 41
         '
-        'AnswerPanelQ140
+        'KaiQuestion140Panel
         '
-        Me.AnswerPanelQ140.Location = New System.Drawing.Point(0, 3780)
-        Me.AnswerPanelQ140.Margin = New System.Windows.Forms.Padding(0)
-        Me.AnswerPanelQ140.Name = "pnlKaiQ140"
-        Me.AnswerPanelQ140.Size = New System.Drawing.Size(25, 0)
-        Me.AnswerPanelQ140.TabIndex = 42
+        Me.KaiQuestion140Panel.Location = New System.Drawing.Point(0, 3780)
+        Me.KaiQuestion140Panel.Margin = New System.Windows.Forms.Padding(0)
+        Me.KaiQuestion140Panel.Name = "pnlKaiQ140"
+        Me.KaiQuestion140Panel.Size = New System.Drawing.Size(25, 0)
+        Me.KaiQuestion140Panel.TabIndex = 42
         '
-        'AnswerPanelQ000
+        'KaiQuestion000Panel
         '
-        Me.AnswerPanelQ000.Location = New System.Drawing.Point(0, 0)
-        Me.AnswerPanelQ000.Margin = New System.Windows.Forms.Padding(0)
-        Me.AnswerPanelQ000.Name = "pnlKaiQ000"
-        Me.AnswerPanelQ000.Size = New System.Drawing.Size(25, 0)
-        Me.AnswerPanelQ000.TabIndex = 34
+        Me.KaiQuestion000Panel.Location = New System.Drawing.Point(0, 0)
+        Me.KaiQuestion000Panel.Margin = New System.Windows.Forms.Padding(0)
+        Me.KaiQuestion000Panel.Name = "pnlKaiQ000"
+        Me.KaiQuestion000Panel.Size = New System.Drawing.Size(25, 0)
+        Me.KaiQuestion000Panel.TabIndex = 34
         '
         'HyokaInputf021
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.Controls.Add(Me.AnswerPanelQ000)
-        Me.Controls.Add(Me.AnswerPanelQ140)
-        Me.Controls.Add(Me.AnswerPanelQ130)
+        Me.Controls.Add(Me.KaiQuestion000Panel)
+        Me.Controls.Add(Me.KaiQuestion140Panel)
+        Me.Controls.Add(Me.KaiQuestion130Panel)
         Me.Controls.Add(Me.KaiQuestion120Panel)
         Me.Controls.Add(Me.KaiQuestion110Panel)
         Me.Controls.Add(Me.KaiQuestion100Panel)

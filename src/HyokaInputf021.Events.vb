@@ -96,7 +96,7 @@ Partial Public Class HyokaInputf021
     ''' <remarks></remarks>
     Private Sub k_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles KaiQuestion010Panel.GotFocus, KaiQuestion020Panel.GotFocus, KaiQuestion030Panel.GotFocus, _
         KaiQuestion040Panel.GotFocus, KaiQuestion050Panel.GotFocus, KaiQuestion060Panel.GotFocus, KaiQuestion070Panel.GotFocus, KaiQuestion080Panel.GotFocus, KaiQuestion090Panel.GotFocus, KaiQuestion100Panel.GotFocus, _
-        KaiQuestion110Panel.GotFocus, KaiQuestion120Panel.GotFocus, AnswerPanelQ130.GotFocus, AnswerPanelQ140.GotFocus, KaiQuestion150Panel.GotFocus, AnswerPanelQ000.GotFocus
+        KaiQuestion110Panel.GotFocus, KaiQuestion120Panel.GotFocus, KaiQuestion130Panel.GotFocus, KaiQuestion140Panel.GotFocus, KaiQuestion150Panel.GotFocus, KaiQuestion000Panel.GotFocus
 
         ' Cuts 4 characters starting at index 6, so it depends on the pnlKaiQnnn naming. For
         ' example, pnlKaiQ010 gives "Q010" and pnlKaiQ000 gives "Q000". A handled control whose

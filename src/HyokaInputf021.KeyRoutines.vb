@@ -82,7 +82,7 @@ Partial Public Class HyokaInputf021
                             Me.optQ030_0.Focus()
                         End If
 
-                    ' The panel two questions back (AnswerPanelQ000) is focused first, then
+                    ' The panel two questions back (KaiQuestion000Panel) is focused first, then
                     ' question 010's panel. Only the later call decides which panel holds focus
                     ' before the answer search. Keep this order: swapped, focus would be left on
                     ' the wrong panel when no answer in question 010 can take focus.
@@ -90,7 +90,7 @@ Partial Public Class HyokaInputf021
                         'もちろん上へ
 
                         'Pnl制御-------------------------
-                        AnswerPanelQ000.Focus()
+                        KaiQuestion000Panel.Focus()
                         KaiQuestion010Panel.Focus()
 
                         For Each ctlo_focusC In Question010Table.Controls
@@ -982,8 +982,8 @@ Partial Public Class HyokaInputf021
             '次のＨＹじゃなかった場合
 
 
-            With AnswerPanelQ130
-                ' For question 130, the panel focused is AnswerPanelQ130 and the answers are
+            With KaiQuestion130Panel
+                ' For question 130, the panel focused is KaiQuestion130Panel and the answers are
                 ' searched in Q130Layout.
                 .Focus()
             End With
@@ -1012,7 +1012,7 @@ Partial Public Class HyokaInputf021
                         'もちろん下へ
 
                         'Pnl制御-------------------------
-                        AnswerPanelQ130.Focus()
+                        KaiQuestion130Panel.Focus()
 
                         For Each ctlo_focusC In Q130Layout.Controls
                             If TypeOf ctlo_focusC Is Windows.Forms.RadioButton Then
@@ -1075,8 +1075,8 @@ Partial Public Class HyokaInputf021
             '次のＨＹじゃなかった場合
 
 
-            With AnswerPanelQ140
-                ' For question 140, the panel focused is AnswerPanelQ140 and the answers are
+            With KaiQuestion140Panel
+                ' For question 140, the panel focused is KaiQuestion140Panel and the answers are
                 ' searched in Q140Layout.
                 .Focus()
             End With
@@ -1105,7 +1105,7 @@ Partial Public Class HyokaInputf021
                         'もちろん下へ
 
                         'Pnl制御-------------------------
-                        AnswerPanelQ140.Focus()
+                        KaiQuestion140Panel.Focus()
 
                         For Each ctlo_focusC In Q140Layout.Controls
                             If TypeOf ctlo_focusC Is Windows.Forms.RadioButton Then
@@ -1213,14 +1213,14 @@ Partial Public Class HyokaInputf021
                             Me.optQ150_0.Focus()
                         End If
 
-                    ' KaiQuestion120Panel is focused first, then AnswerPanelQ130, which holds
+                    ' KaiQuestion120Panel is focused first, then KaiQuestion130Panel, which holds
                     ' focus if no answer in Q130Layout can take it.
                     Case 1
                         'もちろん上へ
 
                         'Pnl制御-------------------------
                         KaiQuestion120Panel.Focus()
-                        AnswerPanelQ130.Focus()
+                        KaiQuestion130Panel.Focus()
 
                         For Each ctlo_focusC In Q130Layout.Controls
                             If TypeOf ctlo_focusC Is Windows.Forms.RadioButton Then

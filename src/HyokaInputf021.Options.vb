@@ -38,10 +38,10 @@ Partial Public Class HyokaInputf021
             Case 2
                RaiseEvent puEvtKeyDown(piKeyValue, pbShift)
             Case 1
-               ' AnswerPanelQ140 is focused last, so it holds focus if none of the Q140 radio
+               ' KaiQuestion140Panel is focused last, so it holds focus if none of the Q140 radio
                ' buttons below takes it.
-               Me.AnswerPanelQ130.Focus()
-               Me.AnswerPanelQ140.Focus()
+               Me.KaiQuestion130Panel.Focus()
+               Me.KaiQuestion140Panel.Focus()
                ' Only direct children of Q140Layout are searched. If more than one button is
                ' checked, the last one checked keeps focus.
                For Each obj In Me.Q140Layout.Controls
@@ -71,9 +71,9 @@ Partial Public Class HyokaInputf021
     '備考：
     '------------------------------------------------------------------
    Public Sub pusub_OptClear()
-      ' Focus is moved to AnswerPanelQ000 before any answer is cleared, so no cleared radio button
+      ' Focus is moved to KaiQuestion000Panel before any answer is cleared, so no cleared radio button
       ' is left holding focus.
-      Me.AnswerPanelQ000.Focus()
+      Me.KaiQuestion000Panel.Focus()
       'tlp割当に割り当てられたコントロール数分のループ
       Dim ctl As Object
       'Question010Table内

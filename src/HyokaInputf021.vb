@@ -82,13 +82,13 @@ Partial Public Class HyokaInputf021
     Friend WithEvents KaiQuestion100Panel As Panel
     Friend WithEvents KaiQuestion110Panel As Panel
     Friend WithEvents KaiQuestion120Panel As Panel
-    Friend WithEvents AnswerPanelQ130 As Panel
-    Friend WithEvents AnswerPanelQ140 As Panel
+    Friend WithEvents KaiQuestion130Panel As Panel
+    Friend WithEvents KaiQuestion140Panel As Panel
     ''' <summary>
     ''' Names here do not follow one pattern; match a panel to its question by its number, not by
     ''' its prefix.
     ''' </summary>
-    Friend WithEvents AnswerPanelQ000 As System.Windows.Forms.Panel
+    Friend WithEvents KaiQuestion000Panel As System.Windows.Forms.Panel
     Friend WithEvents Question020Table As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents optQ020_0 As System.Windows.Forms.RadioButton
     Friend WithEvents optQ020_1 As System.Windows.Forms.RadioButton

@@ -729,7 +729,7 @@ Partial Public Class HyokaInputf03
 
                         '調査項目の指定がある場合はindexチェック
                         With ucHyokaInputf031               '障害程度評価入力画面（第3分割用）
-                            .Section000Panel.Focus()
+                            .pnlKaiQ000.Focus()
                             'フォーカスセット
                             pvsQNext = "cmdQ010"
                             ' The panel name is built from pvsQNext: characters 3 to 6 of
@@ -795,7 +795,7 @@ Partial Public Class HyokaInputf03
 
                                 '調査項目の指定がある場合は indexチェック
                                 With ucHyokaInputf031               '障害程度評価入力画面（第3分割用）
-                                    .Section000Panel.Focus()
+                                    .pnlKaiQ000.Focus()
                                     'フォーカスセット
                                     pvsQNext = "cmdQ010"
                                     CType(.Controls("pnlKai" & pvsQNext.Substring(3, 4)), Panel).Focus()
@@ -813,7 +813,7 @@ Partial Public Class HyokaInputf03
 
                                 '調査項目の指定がある場合は indexチェック
                                 With ucHyokaInputf031               '障害程度評価入力画面（第3分割用）
-                                    .Section000Panel.Focus()
+                                    .pnlKaiQ000.Focus()
                                     'フォーカスセット
                                     pvsQNext = "cmdQ010"
                                     CType(.Controls("pnlKai" & pvsQNext.Substring(3, 4)), Panel).Focus()
@@ -849,7 +849,7 @@ Partial Public Class HyokaInputf03
                                 pvsub_InputCtrl(20)
                                 '調査項目の指定がある場合は indexチェック
                                 With ucHyokaInputf031               '障害程度評価入力画面（第3分割用）
-                                    .Section000Panel.Focus()
+                                    .pnlKaiQ000.Focus()
                                     'フォーカスセット
                                     pvsQNext = "cmdQ010"
                                     CType(.Controls("pnlKai" & pvsQNext.Substring(3, 4)), Panel).Focus()

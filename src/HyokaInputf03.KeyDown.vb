@@ -63,7 +63,7 @@ Partial Public Class HyokaInputf03
                                     ' NullReferenceException on Focus.
                                     Call pvsub_InputCtrl(eInputCtrlGrp.eCtrlDetlInput)
                                     With ucHyokaInputf031
-                                        .Section000Panel.Focus()
+                                        .pnlKaiQ000.Focus()
                                         pvsQNext = "cmdQ010"
                                         With _
                                             CType(.Controls("pnlKai" & pvsQNext.Substring(3, 4)), System.Windows.Forms.Panel)
@@ -86,7 +86,7 @@ Partial Public Class HyokaInputf03
                                 Else
                                     Call pvsub_InputCtrl(eInputCtrlGrp.eCtrlDetlInput)
                                     With ucHyokaInputf031
-                                        .Section000Panel.Focus()
+                                        .pnlKaiQ000.Focus()
                                         pvsQNext = "cmdQ010"
                                         With _
                                             CType(.Controls("pnlKai" & pvsQNext.Substring(3, 4)), System.Windows.Forms.Panel)
@@ -354,7 +354,7 @@ Partial Public Class HyokaInputf03
                     ' checked, option 0 is checked here, so tabbing through alone records a 0
                     ' answer for Q010.
                     With ucHyokaInputf031
-                        .Section000Panel.Focus()
+                        .pnlKaiQ000.Focus()
                         If .optQ010_4.Checked = True Then
                             .optQ010_4.Focus()
                         ElseIf .optQ010_3.Checked = True Then
@@ -372,7 +372,7 @@ Partial Public Class HyokaInputf03
                 Case eufncFctrlTreat.eufncFctrlTab
                     ' Like Shift+Tab, this path can also record option 0 for Q010.
                     With ucHyokaInputf031
-                        .Section000Panel.Focus()
+                        .pnlKaiQ000.Focus()
                         If .optQ010_4.Checked = True Then
                             .optQ010_4.Focus()
                         ElseIf .optQ010_3.Checked = True Then
@@ -408,7 +408,7 @@ Partial Public Class HyokaInputf03
                         ' The question's panel is focused first, then focus returns to the
                         ' button, so the cursor stays on the button. Tab and Enter also keep
                         ' it there.
-                        .Section000Panel.Focus()
+                        .pnlKaiQ000.Focus()
                         DirectCast(.Controls("pnlKai" & swStr), System.Windows.Forms.Panel).Focus()
                         DirectCast(poSender, System.Windows.Forms.Button).Focus()
                     End With
@@ -426,7 +426,7 @@ Partial Public Class HyokaInputf03
     ''' </summary>
     Private Sub pvsub_cmdQNext_KeyDown(ByVal piKeyValue As Integer, ByVal pbShift As Boolean)
         With ucHyokaInputf031
-            .Section000Panel.Focus()
+            .pnlKaiQ000.Focus()
         End With
         Select Case pvsQNext
             Case "cmdQ010"
@@ -761,7 +761,7 @@ Partial Public Class HyokaInputf03
         ' Reset the question cursor to Q010 so pvsub_cmdQNext_KeyDown starts from the first
         ' question.
         pvsQNext = "cmdQ010"
-        ucHyokaInputf031.Section000Panel.Focus()
+        ucHyokaInputf031.pnlKaiQ000.Focus()
         With _
             CType(ucHyokaInputf031.Controls("pnlKai" & pvsQNext.Substring(3, 4)), System.Windows.Forms.Panel)
             .Focus()

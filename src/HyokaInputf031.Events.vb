@@ -73,8 +73,8 @@ Partial Public Class HyokaInputf031
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub k_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles Section000Panel.GotFocus, pnlKaiQ010.GotFocus, pnlKaiQ020.GotFocus, pnlKaiQ030.GotFocus, pnlKaiQ040.GotFocus, pnlKaiQ050.GotFocus, _
-                                            Section060Panel.GotFocus, Section070Panel.GotFocus, Section080Panel.GotFocus, Section090Panel.GotFocus, Section100Panel.GotFocus, Section110Panel.GotFocus
+    Private Sub k_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles pnlKaiQ000.GotFocus, pnlKaiQ010.GotFocus, pnlKaiQ020.GotFocus, pnlKaiQ030.GotFocus, pnlKaiQ040.GotFocus, pnlKaiQ050.GotFocus, _
+                                            pnlKaiQ060.GotFocus, pnlKaiQ070.GotFocus, pnlKaiQ080.GotFocus, pnlKaiQ090.GotFocus, pnlKaiQ100.GotFocus, pnlKaiQ110.GotFocus
 
         ' Panels take the key from characters 6 to 9, so "pnlKaiQ010" gives "Q010", the same form
         ' the option buttons report. A panel name shorter than 10 characters makes Substring
@@ -255,9 +255,9 @@ Partial Public Class HyokaInputf031
 
                 Case 1
                     ' Before the previous question's panel gets focus, the panel one step further
-                    ' back gets it first: Section000Panel here, then pnlKaiQ010. Every backward
+                    ' back gets it first: pnlKaiQ000 here, then pnlKaiQ010. Every backward
                     ' move below keeps this two-panel order.
-                    Section000Panel.Focus()
+                    pnlKaiQ000.Focus()
                     pnlKaiQ010.Focus()
                     For Each lcDisp As System.Windows.Forms.Control In Question010Layout.Controls
                         If TypeOf lcDisp Is RadioButton Then
@@ -389,14 +389,14 @@ Partial Public Class HyokaInputf031
     End Sub
     ''' <summary>
     ''' Keys on question 050. Enter or a result of 2 moves to question 060, whose panel is
-    ''' Section060Panel rather than a pnlKaiQ panel. A result of 1 moves back to question 040, after
+    ''' pnlKaiQ060 rather than a pnlKaiQ panel. A result of 1 moves back to question 040, after
     ''' first focusing pnlKaiQ030.
     ''' </summary>
     Private Sub pvs_q050_KeyDown(ByVal piKeyValue As Integer, ByVal pbShift As Boolean)
 
         Dim lnDef As Byte = 0
         If piKeyValue = 13 Then
-            Section060Panel.Focus()
+            pnlKaiQ060.Focus()
             For Each lcDisp As System.Windows.Forms.Control In Question060Layout.Controls
                 If TypeOf lcDisp Is RadioButton Then
                     If DirectCast(lcDisp, System.Windows.Forms.RadioButton).Checked Then
@@ -412,7 +412,7 @@ Partial Public Class HyokaInputf031
         Else
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case 2
-                    Section060Panel.Focus()
+                    pnlKaiQ060.Focus()
                     For Each lcDisp As System.Windows.Forms.Control In Question060Layout.Controls
                         If TypeOf lcDisp Is RadioButton Then
                             If DirectCast(lcDisp, System.Windows.Forms.RadioButton).Checked Then
@@ -445,14 +445,14 @@ Partial Public Class HyokaInputf031
     End Sub
 
     ''' <summary>
-    ''' Keys on question 060. Enter or a result of 2 moves to question 070 through Section070Panel.
+    ''' Keys on question 060. Enter or a result of 2 moves to question 070 through pnlKaiQ070.
     ''' A result of 1 moves back to question 050, after first focusing pnlKaiQ040.
     ''' </summary>
     Private Sub pvs_q060_KeyDown(ByVal piKeyValue As Integer, ByVal pbShift As Boolean)
 
         Dim lnDef As Byte = 0
         If piKeyValue = 13 Then
-            Section070Panel.Focus()
+            pnlKaiQ070.Focus()
             For Each lcDisp As System.Windows.Forms.Control In Question070Layout.Controls
                 If TypeOf lcDisp Is RadioButton Then
                     If DirectCast(lcDisp, System.Windows.Forms.RadioButton).Checked Then
@@ -468,7 +468,7 @@ Partial Public Class HyokaInputf031
         Else
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case 2
-                    Section070Panel.Focus()
+                    pnlKaiQ070.Focus()
                     For Each lcDisp As System.Windows.Forms.Control In Question070Layout.Controls
                         If TypeOf lcDisp Is RadioButton Then
                             If DirectCast(lcDisp, System.Windows.Forms.RadioButton).Checked Then
@@ -502,15 +502,15 @@ Partial Public Class HyokaInputf031
 
 
     ''' <summary>
-    ''' Keys on question 070. Enter or a result of 2 moves to question 080 through Section080Panel.
-    ''' A result of 1 moves back to question 060 through Section060Panel, after first focusing
+    ''' Keys on question 070. Enter or a result of 2 moves to question 080 through pnlKaiQ080.
+    ''' A result of 1 moves back to question 060 through pnlKaiQ060, after first focusing
     ''' pnlKaiQ050.
     ''' </summary>
     Private Sub pvs_q070_KeyDown(ByVal piKeyValue As Integer, ByVal pbShift As Boolean)
 
         Dim lnDef As Byte = 0
         If piKeyValue = 13 Then
-            Section080Panel.Focus()
+            pnlKaiQ080.Focus()
             For Each lcDisp As System.Windows.Forms.Control In Question080Layout.Controls
                 If TypeOf lcDisp Is RadioButton Then
                     If DirectCast(lcDisp, System.Windows.Forms.RadioButton).Checked Then
@@ -526,7 +526,7 @@ Partial Public Class HyokaInputf031
         Else
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case 2
-                    Section080Panel.Focus()
+                    pnlKaiQ080.Focus()
                     For Each lcDisp As System.Windows.Forms.Control In Question080Layout.Controls
                         If TypeOf lcDisp Is RadioButton Then
                             If DirectCast(lcDisp, System.Windows.Forms.RadioButton).Checked Then
@@ -543,7 +543,7 @@ Partial Public Class HyokaInputf031
                     pnlKaiQ050.Focus()
                     ' The panel of the question being entered gets focus before its options,
                     ' matching the forward moves.
-                    Section060Panel.Focus()
+                    pnlKaiQ060.Focus()
                     For Each lcDisp As System.Windows.Forms.Control In Question060Layout.Controls
                         If TypeOf lcDisp Is RadioButton Then
                             If DirectCast(lcDisp, System.Windows.Forms.RadioButton).Checked Then

@@ -26,13 +26,13 @@ Partial Class HyokaInputf031
     Friend WithEvents pnlKaiQ020 As System.Windows.Forms.Panel
     Friend WithEvents pnlKaiQ030 As System.Windows.Forms.Panel
     Friend WithEvents pnlKaiQ050 As System.Windows.Forms.Panel
-    Friend WithEvents Section060Panel As System.Windows.Forms.Panel
-    Friend WithEvents Section070Panel As System.Windows.Forms.Panel
-    Friend WithEvents Section080Panel As System.Windows.Forms.Panel
-    Friend WithEvents Section090Panel As System.Windows.Forms.Panel
-    Friend WithEvents Section100Panel As System.Windows.Forms.Panel
-    Friend WithEvents Section110Panel As System.Windows.Forms.Panel
-    Friend WithEvents Section000Panel As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ060 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ070 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ080 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ090 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ100 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ110 As System.Windows.Forms.Panel
+    Friend WithEvents pnlKaiQ000 As System.Windows.Forms.Panel
 
     Friend WithEvents Question020Layout As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents optQ020_0 As System.Windows.Forms.RadioButton

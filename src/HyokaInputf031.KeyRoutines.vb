@@ -23,7 +23,7 @@ Partial Public Class HyokaInputf031
         If piKeyValue = Keys.Enter Then
             ' The section panel takes focus before the answer button. The button's Focus call then
             ' moves focus inside that section.
-            Section090Panel.Focus()
+            pnlKaiQ090.Focus()
             ' Focus lands on the checked answer. If more than one button in the layout is checked,
             ' the last one in Controls order keeps focus.
             For Each oControl In Question090Layout.Controls
@@ -40,7 +40,7 @@ Partial Public Class HyokaInputf031
             ' to Q090 and 1 moves back to Q070. Any other result leaves focus where it is.
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case 2
-                    Section090Panel.Focus()
+                    pnlKaiQ090.Focus()
                     For Each oControl In Question090Layout.Controls
                         If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                             oControl.Focus()
@@ -52,8 +52,8 @@ Partial Public Class HyokaInputf031
                 Case 1
                     ' Going back focuses the panel two sections up, then the previous one, before
                     ' the answer. The same order is kept in every handler.
-                    Section060Panel.Focus()
-                    Section070Panel.Focus()
+                    pnlKaiQ060.Focus()
+                    pnlKaiQ070.Focus()
                     For Each oControl In Me.Question070Layout.Controls
                         If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                             oControl.Focus()
@@ -77,7 +77,7 @@ Partial Public Class HyokaInputf031
         Dim oControl As Control
 
         If piKeyValue = Keys.Enter Then
-            Section100Panel.Focus()
+            pnlKaiQ100.Focus()
             For Each oControl In Question100Layout.Controls
                 If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                     oControl.Focus()
@@ -89,7 +89,7 @@ Partial Public Class HyokaInputf031
 
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case 2
-                    Section100Panel.Focus()
+                    pnlKaiQ100.Focus()
                     For Each oControl In Question100Layout.Controls
                         If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                             oControl.Focus()
@@ -99,8 +99,8 @@ Partial Public Class HyokaInputf031
                     If bFg = 0 Then optQ100_0.Focus()
 
                 Case 1
-                    Section070Panel.Focus()
-                    Section080Panel.Focus()
+                    pnlKaiQ070.Focus()
+                    pnlKaiQ080.Focus()
                     For Each oControl In Me.Question080Layout.Controls
                         If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                             oControl.Focus()
@@ -124,7 +124,7 @@ Partial Public Class HyokaInputf031
         Dim oControl As Control
 
         If piKeyValue = Keys.Enter Then
-            Section110Panel.Focus()
+            pnlKaiQ110.Focus()
             For Each oControl In Question110Layout.Controls
                 If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                     oControl.Focus()
@@ -136,7 +136,7 @@ Partial Public Class HyokaInputf031
 
             Select Case _comInput.pufnc_UctrlTreatGet(Me, piKeyValue, pbShift)
                 Case 2
-                    Section110Panel.Focus()
+                    pnlKaiQ110.Focus()
                     For Each oControl In Question110Layout.Controls
                         If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                             oControl.Focus()
@@ -146,8 +146,8 @@ Partial Public Class HyokaInputf031
                     If bFg = 0 Then optQ110_0.Focus()
 
                 Case 1
-                    Section080Panel.Focus()
-                    Section090Panel.Focus()
+                    pnlKaiQ080.Focus()
+                    pnlKaiQ090.Focus()
                     For Each oControl In Me.Question090Layout.Controls
                         If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                             oControl.Focus()
@@ -182,8 +182,8 @@ Partial Public Class HyokaInputf031
                 ' Moving back from the last question still stays inside this control and goes to
                 ' Q100.
                 Case 1
-                    Section090Panel.Focus()
-                    Section100Panel.Focus()
+                    pnlKaiQ090.Focus()
+                    pnlKaiQ100.Focus()
                     For Each oControl In Question100Layout.Controls
                         If TypeOf oControl Is RadioButton AndAlso CType(oControl, RadioButton).Checked Then
                             oControl.Focus()
@@ -205,7 +205,7 @@ Partial Public Class HyokaInputf031
         Dim oControl As Object
 
         '画面クリア開始
-        Section000Panel.Focus()
+        pnlKaiQ000.Focus()
 
         '## Q010のラジオボタンクリア
         For Each oControl In Me.Question010Layout.Controls

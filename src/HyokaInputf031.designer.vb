@@ -110,13 +110,13 @@ Partial Public Class HyokaInputf031
         Me.pnlKaiQ020 = New System.Windows.Forms.Panel()
         Me.pnlKaiQ030 = New System.Windows.Forms.Panel()
         Me.pnlKaiQ050 = New System.Windows.Forms.Panel()
-        Me.Section060Panel = New System.Windows.Forms.Panel()
-        Me.Section070Panel = New System.Windows.Forms.Panel()
-        Me.Section080Panel = New System.Windows.Forms.Panel()
-        Me.Section090Panel = New System.Windows.Forms.Panel()
-        Me.Section100Panel = New System.Windows.Forms.Panel()
-        Me.Section110Panel = New System.Windows.Forms.Panel()
-        Me.Section000Panel = New System.Windows.Forms.Panel()
+        Me.pnlKaiQ060 = New System.Windows.Forms.Panel()
+        Me.pnlKaiQ070 = New System.Windows.Forms.Panel()
+        Me.pnlKaiQ080 = New System.Windows.Forms.Panel()
+        Me.pnlKaiQ090 = New System.Windows.Forms.Panel()
+        Me.pnlKaiQ100 = New System.Windows.Forms.Panel()
+        Me.pnlKaiQ110 = New System.Windows.Forms.Panel()
+        Me.pnlKaiQ000 = New System.Windows.Forms.Panel()
         Me.tlpPnlQ010.SuspendLayout()
         Me.Question010Layout.SuspendLayout()
         Me.pnlQ010.SuspendLayout()
@@ -1642,73 +1642,73 @@ Partial Public Class HyokaInputf031
         Me.pnlKaiQ050.Size = New System.Drawing.Size(25, 0)
         Me.pnlKaiQ050.TabIndex = 33
         '
-        'Section060Panel
+        'pnlKaiQ060
         '
-        Me.Section060Panel.Location = New System.Drawing.Point(0, 1620)
-        Me.Section060Panel.Name = "pnlKaiQ060"
-        Me.Section060Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Section060Panel.TabIndex = 34
+        Me.pnlKaiQ060.Location = New System.Drawing.Point(0, 1620)
+        Me.pnlKaiQ060.Name = "pnlKaiQ060"
+        Me.pnlKaiQ060.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ060.TabIndex = 34
         '
-        'Section070Panel
+        'pnlKaiQ070
         '
-        Me.Section070Panel.Location = New System.Drawing.Point(0, 1890)
-        Me.Section070Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Section070Panel.Name = "pnlKaiQ070"
-        Me.Section070Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Section070Panel.TabIndex = 35
+        Me.pnlKaiQ070.Location = New System.Drawing.Point(0, 1890)
+        Me.pnlKaiQ070.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ070.Name = "pnlKaiQ070"
+        Me.pnlKaiQ070.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ070.TabIndex = 35
         '
-        'Section080Panel
+        'pnlKaiQ080
         '
-        Me.Section080Panel.Location = New System.Drawing.Point(0, 2160)
-        Me.Section080Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Section080Panel.Name = "pnlKaiQ080"
-        Me.Section080Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Section080Panel.TabIndex = 36
+        Me.pnlKaiQ080.Location = New System.Drawing.Point(0, 2160)
+        Me.pnlKaiQ080.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ080.Name = "pnlKaiQ080"
+        Me.pnlKaiQ080.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ080.TabIndex = 36
         '
-        'Section090Panel
+        'pnlKaiQ090
         '
-        Me.Section090Panel.Location = New System.Drawing.Point(0, 2430)
-        Me.Section090Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Section090Panel.Name = "pnlKaiQ090"
-        Me.Section090Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Section090Panel.TabIndex = 37
+        Me.pnlKaiQ090.Location = New System.Drawing.Point(0, 2430)
+        Me.pnlKaiQ090.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ090.Name = "pnlKaiQ090"
+        Me.pnlKaiQ090.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ090.TabIndex = 37
         '
-        'Section100Panel
+        'pnlKaiQ100
         '
-        Me.Section100Panel.Location = New System.Drawing.Point(0, 2700)
-        Me.Section100Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Section100Panel.Name = "pnlKaiQ100"
-        Me.Section100Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Section100Panel.TabIndex = 38
+        Me.pnlKaiQ100.Location = New System.Drawing.Point(0, 2700)
+        Me.pnlKaiQ100.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ100.Name = "pnlKaiQ100"
+        Me.pnlKaiQ100.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ100.TabIndex = 38
         '
-        'Section110Panel
+        'pnlKaiQ110
         '
-        Me.Section110Panel.Location = New System.Drawing.Point(0, 2970)
-        Me.Section110Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Section110Panel.Name = "pnlKaiQ110"
-        Me.Section110Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Section110Panel.TabIndex = 39
+        Me.pnlKaiQ110.Location = New System.Drawing.Point(0, 2970)
+        Me.pnlKaiQ110.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ110.Name = "pnlKaiQ110"
+        Me.pnlKaiQ110.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ110.TabIndex = 39
         '
-        'Section000Panel
+        'pnlKaiQ000
         '
-        Me.Section000Panel.Location = New System.Drawing.Point(0, 0)
-        Me.Section000Panel.Margin = New System.Windows.Forms.Padding(0)
-        Me.Section000Panel.Name = "pnlKaiQ000"
-        Me.Section000Panel.Size = New System.Drawing.Size(25, 0)
-        Me.Section000Panel.TabIndex = 34
+        Me.pnlKaiQ000.Location = New System.Drawing.Point(0, 0)
+        Me.pnlKaiQ000.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlKaiQ000.Name = "pnlKaiQ000"
+        Me.pnlKaiQ000.Size = New System.Drawing.Size(25, 0)
+        Me.pnlKaiQ000.TabIndex = 34
         '
         'HyokaInputf031
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.Controls.Add(Me.Section000Panel)
-        Me.Controls.Add(Me.Section110Panel)
-        Me.Controls.Add(Me.Section100Panel)
-        Me.Controls.Add(Me.Section090Panel)
-        Me.Controls.Add(Me.Section080Panel)
-        Me.Controls.Add(Me.Section070Panel)
-        Me.Controls.Add(Me.Section060Panel)
+        Me.Controls.Add(Me.pnlKaiQ000)
+        Me.Controls.Add(Me.pnlKaiQ110)
+        Me.Controls.Add(Me.pnlKaiQ100)
+        Me.Controls.Add(Me.pnlKaiQ090)
+        Me.Controls.Add(Me.pnlKaiQ080)
+        Me.Controls.Add(Me.pnlKaiQ070)
+        Me.Controls.Add(Me.pnlKaiQ060)
         Me.Controls.Add(Me.pnlKaiQ050)
         Me.Controls.Add(Me.pnlKaiQ030)
         Me.Controls.Add(Me.pnlKaiQ020)
