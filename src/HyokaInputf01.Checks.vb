@@ -21,7 +21,6 @@ Partial Public Class HyokaInputf01
         Dim oDr As OleDbDataReader = Nothing
         Dim bRet As Boolean = False
         Dim sSql As String = ""
-        Dim sYmd As String = ""
         Dim sSex As String = ""
 
         '+++++++++++++++++++++++++++
@@ -104,9 +103,6 @@ Partial Public Class HyokaInputf01
                         ElseIf sSex = "2" Then
                             optWoman.Checked = True
                         End If
-                        ' Despite its name, sYmd holds the sex code, and it is passed as @seibetsu
-                        ' in the standard-value query.
-                        sYmd = pvoComProc.pufnc_DBNullToString(oDr("seibetsu"), "")
                         ' Age is worked out only when the birth date is valid and strictly before
                         ' the survey date. Otherwise it shows 0, and the standard lookup below
                         ' then uses 0 as the age.
@@ -154,7 +150,7 @@ Partial Public Class HyokaInputf01
                             .Parameters.Add("@age", OleDbType.Integer) '年齢
                             '値の設定
                             .Parameters("@kbn").Value = BiStandardKind
-                            .Parameters("@seibetsu").Value = sYmd
+                            .Parameters("@seibetsu").Value = sSex
                             .Parameters("@age").Value = CInt(ucnNenrei.ucValue)
                         End With
                         If _database.pufnc_ExecuteReader(oCmDB, "標準値取得", oDr) = False Then
@@ -163,21 +159,21 @@ Partial Public Class HyokaInputf01
                             oDr.Read()
                             ' "#0.0" keeps one decimal place and at least one integer digit. For
                             ' example, 12.34 shows as "12.3" and 0.5 shows as "0.5".
-                            HyojunLabel1.Text = Format(oDr("st1"), "#0.0")
-                            HighStandardLabel1.Text = Format(oDr("sth1"), "#0.0")
-                            HeaderLabel2.Text = Format(oDr("st2"), "#0.0")
-                            DoubleHeaderLabel2.Text = Format(oDr("sth2"), "#0.0")
-                            HeaderGroupLabel.Text = Format(oDr("st3"), "#0.0")
-                            DoubleHeaderGroupLabel.Text = Format(oDr("sth3"), "#0.0")
+                            StandardLabel1.Text = Format(oDr("st1"), "#0.0")
+                            StandardHighLabel1.Text = Format(oDr("sth1"), "#0.0")
+                            StandardLabel2.Text = Format(oDr("st2"), "#0.0")
+                            StandardHighLabel2.Text = Format(oDr("sth2"), "#0.0")
+                            StandardLabelGroup.Text = Format(oDr("st3"), "#0.0")
+                            StandardHighLabelGroup.Text = Format(oDr("sth3"), "#0.0")
                         Else
                             ' When no age band matches, all reference labels are cleared so that
                             ' values from an earlier lookup do not stay on screen.
-                            HyojunLabel1.Text = ""
-                            HighStandardLabel1.Text = ""
-                            HeaderLabel2.Text = ""
-                            DoubleHeaderLabel2.Text = ""
-                            HeaderGroupLabel.Text = ""
-                            DoubleHeaderGroupLabel.Text = ""
+                            StandardLabel1.Text = ""
+                            StandardHighLabel1.Text = ""
+                            StandardLabel2.Text = ""
+                            StandardHighLabel2.Text = ""
+                            StandardLabelGroup.Text = ""
+                            StandardHighLabelGroup.Text = ""
                         End If
                     End If
 

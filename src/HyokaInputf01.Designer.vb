@@ -49,21 +49,21 @@ Partial Class HyokaInputf01
         Me.Label23 = New System.Windows.Forms.Label
         Me.tlpHyojun1 = New System.Windows.Forms.TableLayoutPanel
         Me.Label35 = New System.Windows.Forms.Label
-        Me.HyojunLabel1 = New System.Windows.Forms.Label
+        Me.StandardLabel1 = New System.Windows.Forms.Label
         Me.Label27 = New System.Windows.Forms.Label
-        Me.HighStandardLabel1 = New System.Windows.Forms.Label
-        Me.PageLabel1 = New System.Windows.Forms.Label
-        Me.PageLabel2 = New System.Windows.Forms.Label
-        Me.PageGroupLabel = New System.Windows.Forms.Label
+        Me.StandardHighLabel1 = New System.Windows.Forms.Label
+        Me.lblP1 = New System.Windows.Forms.Label
+        Me.lblP2 = New System.Windows.Forms.Label
+        Me.lblPG = New System.Windows.Forms.Label
         Me.tlpHyojun2 = New System.Windows.Forms.TableLayoutPanel
         Me.Label26 = New System.Windows.Forms.Label
-        Me.HeaderLabel2 = New System.Windows.Forms.Label
-        Me.DoubleHeaderLabel2 = New System.Windows.Forms.Label
+        Me.StandardLabel2 = New System.Windows.Forms.Label
+        Me.StandardHighLabel2 = New System.Windows.Forms.Label
         Me.Label33 = New System.Windows.Forms.Label
         Me.tlpHyojunG = New System.Windows.Forms.TableLayoutPanel
         Me.Label39 = New System.Windows.Forms.Label
-        Me.HeaderGroupLabel = New System.Windows.Forms.Label
-        Me.DoubleHeaderGroupLabel = New System.Windows.Forms.Label
+        Me.StandardLabelGroup = New System.Windows.Forms.Label
+        Me.StandardHighLabelGroup = New System.Windows.Forms.Label
         Me.Label37 = New System.Windows.Forms.Label
         Me.tlpQPoint = New System.Windows.Forms.TableLayoutPanel
         Me.QuestionLabelQ010 = New System.Windows.Forms.Label
@@ -440,9 +440,9 @@ Partial Class HyokaInputf01
         Me.TableLayoutPanel1.Controls.Add(Me.Label20, 3, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.tlpHyojunM, 0, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.tlpHyojun1, 1, 2)
-        Me.TableLayoutPanel1.Controls.Add(Me.PageLabel1, 1, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.PageLabel2, 2, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.PageGroupLabel, 3, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblP1, 1, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblP2, 2, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblPG, 3, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.tlpHyojun2, 2, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.tlpHyojunG, 3, 2)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(54, 197)
@@ -569,9 +569,9 @@ Partial Class HyokaInputf01
         Me.tlpHyojun1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 30.0!))
         Me.tlpHyojun1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 20.0!))
         Me.tlpHyojun1.Controls.Add(Me.Label35, 3, 0)
-        Me.tlpHyojun1.Controls.Add(Me.HyojunLabel1, 0, 0)
+        Me.tlpHyojun1.Controls.Add(Me.StandardLabel1, 0, 0)
         Me.tlpHyojun1.Controls.Add(Me.Label27, 1, 0)
-        Me.tlpHyojun1.Controls.Add(Me.HighStandardLabel1, 2, 0)
+        Me.tlpHyojun1.Controls.Add(Me.StandardHighLabel1, 2, 0)
         Me.tlpHyojun1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tlpHyojun1.Location = New System.Drawing.Point(226, 59)
         Me.tlpHyojun1.Margin = New System.Windows.Forms.Padding(0)
@@ -595,17 +595,17 @@ Partial Class HyokaInputf01
         Me.Label35.Text = ")"
         Me.Label35.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'HyojunLabel1
+        'StandardLabel1
         '
-        Me.HyojunLabel1.BackColor = System.Drawing.Color.MistyRose
-        Me.HyojunLabel1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.HyojunLabel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.HyojunLabel1.Location = New System.Drawing.Point(0, 0)
-        Me.HyojunLabel1.Margin = New System.Windows.Forms.Padding(0)
-        Me.HyojunLabel1.Name = "lblH1"
-        Me.HyojunLabel1.Size = New System.Drawing.Size(89, 25)
-        Me.HyojunLabel1.TabIndex = 364
-        Me.HyojunLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StandardLabel1.BackColor = System.Drawing.Color.MistyRose
+        Me.StandardLabel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.StandardLabel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.StandardLabel1.Location = New System.Drawing.Point(0, 0)
+        Me.StandardLabel1.Margin = New System.Windows.Forms.Padding(0)
+        Me.StandardLabel1.Name = "lblH1"
+        Me.StandardLabel1.Size = New System.Drawing.Size(89, 25)
+        Me.StandardLabel1.TabIndex = 364
+        Me.StandardLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label27
         '
@@ -620,56 +620,56 @@ Partial Class HyokaInputf01
         Me.Label27.Text = "("
         Me.Label27.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'HighStandardLabel1
+        'StandardHighLabel1
         '
-        Me.HighStandardLabel1.BackColor = System.Drawing.Color.MistyRose
-        Me.HighStandardLabel1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.HighStandardLabel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.HighStandardLabel1.Location = New System.Drawing.Point(111, 0)
-        Me.HighStandardLabel1.Margin = New System.Windows.Forms.Padding(0)
-        Me.HighStandardLabel1.Name = "lblHH1"
-        Me.HighStandardLabel1.Size = New System.Drawing.Size(67, 25)
-        Me.HighStandardLabel1.TabIndex = 365
-        Me.HighStandardLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StandardHighLabel1.BackColor = System.Drawing.Color.MistyRose
+        Me.StandardHighLabel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.StandardHighLabel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.StandardHighLabel1.Location = New System.Drawing.Point(111, 0)
+        Me.StandardHighLabel1.Margin = New System.Windows.Forms.Padding(0)
+        Me.StandardHighLabel1.Name = "lblHH1"
+        Me.StandardHighLabel1.Size = New System.Drawing.Size(67, 25)
+        Me.StandardHighLabel1.TabIndex = 365
+        Me.StandardHighLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'PageLabel1
+        'lblP1
         '
-        Me.PageLabel1.BackColor = System.Drawing.SystemColors.Window
-        Me.PageLabel1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PageLabel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.PageLabel1.Location = New System.Drawing.Point(226, 34)
-        Me.PageLabel1.Margin = New System.Windows.Forms.Padding(0)
-        Me.PageLabel1.Name = "lblP1"
-        Me.PageLabel1.Size = New System.Drawing.Size(224, 24)
-        Me.PageLabel1.TabIndex = 7
-        Me.PageLabel1.Text = "0"
-        Me.PageLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblP1.BackColor = System.Drawing.SystemColors.Window
+        Me.lblP1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblP1.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblP1.Location = New System.Drawing.Point(226, 34)
+        Me.lblP1.Margin = New System.Windows.Forms.Padding(0)
+        Me.lblP1.Name = "lblP1"
+        Me.lblP1.Size = New System.Drawing.Size(224, 24)
+        Me.lblP1.TabIndex = 7
+        Me.lblP1.Text = "0"
+        Me.lblP1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'PageLabel2
+        'lblP2
         '
-        Me.PageLabel2.BackColor = System.Drawing.SystemColors.Window
-        Me.PageLabel2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PageLabel2.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.PageLabel2.Location = New System.Drawing.Point(451, 34)
-        Me.PageLabel2.Margin = New System.Windows.Forms.Padding(0)
-        Me.PageLabel2.Name = "lblP2"
-        Me.PageLabel2.Size = New System.Drawing.Size(224, 24)
-        Me.PageLabel2.TabIndex = 8
-        Me.PageLabel2.Text = "0"
-        Me.PageLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblP2.BackColor = System.Drawing.SystemColors.Window
+        Me.lblP2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblP2.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblP2.Location = New System.Drawing.Point(451, 34)
+        Me.lblP2.Margin = New System.Windows.Forms.Padding(0)
+        Me.lblP2.Name = "lblP2"
+        Me.lblP2.Size = New System.Drawing.Size(224, 24)
+        Me.lblP2.TabIndex = 8
+        Me.lblP2.Text = "0"
+        Me.lblP2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'PageGroupLabel
+        'lblPG
         '
-        Me.PageGroupLabel.BackColor = System.Drawing.SystemColors.Window
-        Me.PageGroupLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PageGroupLabel.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.PageGroupLabel.Location = New System.Drawing.Point(676, 34)
-        Me.PageGroupLabel.Margin = New System.Windows.Forms.Padding(0)
-        Me.PageGroupLabel.Name = "lblPG"
-        Me.PageGroupLabel.Size = New System.Drawing.Size(226, 24)
-        Me.PageGroupLabel.TabIndex = 9
-        Me.PageGroupLabel.Text = "0"
-        Me.PageGroupLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblPG.BackColor = System.Drawing.SystemColors.Window
+        Me.lblPG.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblPG.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblPG.Location = New System.Drawing.Point(676, 34)
+        Me.lblPG.Margin = New System.Windows.Forms.Padding(0)
+        Me.lblPG.Name = "lblPG"
+        Me.lblPG.Size = New System.Drawing.Size(226, 24)
+        Me.lblPG.TabIndex = 9
+        Me.lblPG.Text = "0"
+        Me.lblPG.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'tlpHyojun2
         '
@@ -679,8 +679,8 @@ Partial Class HyokaInputf01
         Me.tlpHyojun2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 30.0!))
         Me.tlpHyojun2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 20.0!))
         Me.tlpHyojun2.Controls.Add(Me.Label26, 3, 0)
-        Me.tlpHyojun2.Controls.Add(Me.HeaderLabel2, 0, 0)
-        Me.tlpHyojun2.Controls.Add(Me.DoubleHeaderLabel2, 2, 0)
+        Me.tlpHyojun2.Controls.Add(Me.StandardLabel2, 0, 0)
+        Me.tlpHyojun2.Controls.Add(Me.StandardHighLabel2, 2, 0)
         Me.tlpHyojun2.Controls.Add(Me.Label33, 1, 0)
         Me.tlpHyojun2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tlpHyojun2.Location = New System.Drawing.Point(451, 59)
@@ -704,29 +704,29 @@ Partial Class HyokaInputf01
         Me.Label26.Text = ")"
         Me.Label26.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'HeaderLabel2
+        'StandardLabel2
         '
-        Me.HeaderLabel2.BackColor = System.Drawing.Color.MistyRose
-        Me.HeaderLabel2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.HeaderLabel2.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.HeaderLabel2.Location = New System.Drawing.Point(0, 0)
-        Me.HeaderLabel2.Margin = New System.Windows.Forms.Padding(0)
-        Me.HeaderLabel2.Name = "lblH2"
-        Me.HeaderLabel2.Size = New System.Drawing.Size(89, 25)
-        Me.HeaderLabel2.TabIndex = 364
-        Me.HeaderLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StandardLabel2.BackColor = System.Drawing.Color.MistyRose
+        Me.StandardLabel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.StandardLabel2.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.StandardLabel2.Location = New System.Drawing.Point(0, 0)
+        Me.StandardLabel2.Margin = New System.Windows.Forms.Padding(0)
+        Me.StandardLabel2.Name = "lblH2"
+        Me.StandardLabel2.Size = New System.Drawing.Size(89, 25)
+        Me.StandardLabel2.TabIndex = 364
+        Me.StandardLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'DoubleHeaderLabel2
+        'StandardHighLabel2
         '
-        Me.DoubleHeaderLabel2.BackColor = System.Drawing.Color.MistyRose
-        Me.DoubleHeaderLabel2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DoubleHeaderLabel2.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.DoubleHeaderLabel2.Location = New System.Drawing.Point(111, 0)
-        Me.DoubleHeaderLabel2.Margin = New System.Windows.Forms.Padding(0)
-        Me.DoubleHeaderLabel2.Name = "lblHH2"
-        Me.DoubleHeaderLabel2.Size = New System.Drawing.Size(67, 25)
-        Me.DoubleHeaderLabel2.TabIndex = 365
-        Me.DoubleHeaderLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StandardHighLabel2.BackColor = System.Drawing.Color.MistyRose
+        Me.StandardHighLabel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.StandardHighLabel2.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.StandardHighLabel2.Location = New System.Drawing.Point(111, 0)
+        Me.StandardHighLabel2.Margin = New System.Windows.Forms.Padding(0)
+        Me.StandardHighLabel2.Name = "lblHH2"
+        Me.StandardHighLabel2.Size = New System.Drawing.Size(67, 25)
+        Me.StandardHighLabel2.TabIndex = 365
+        Me.StandardHighLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label33
         '
@@ -749,8 +749,8 @@ Partial Class HyokaInputf01
         Me.tlpHyojunG.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 30.0!))
         Me.tlpHyojunG.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 20.0!))
         Me.tlpHyojunG.Controls.Add(Me.Label39, 3, 0)
-        Me.tlpHyojunG.Controls.Add(Me.HeaderGroupLabel, 0, 0)
-        Me.tlpHyojunG.Controls.Add(Me.DoubleHeaderGroupLabel, 2, 0)
+        Me.tlpHyojunG.Controls.Add(Me.StandardLabelGroup, 0, 0)
+        Me.tlpHyojunG.Controls.Add(Me.StandardHighLabelGroup, 2, 0)
         Me.tlpHyojunG.Controls.Add(Me.Label37, 1, 0)
         Me.tlpHyojunG.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tlpHyojunG.Location = New System.Drawing.Point(676, 59)
@@ -774,29 +774,29 @@ Partial Class HyokaInputf01
         Me.Label39.Text = ")"
         Me.Label39.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'HeaderGroupLabel
+        'StandardLabelGroup
         '
-        Me.HeaderGroupLabel.BackColor = System.Drawing.Color.MistyRose
-        Me.HeaderGroupLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.HeaderGroupLabel.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.HeaderGroupLabel.Location = New System.Drawing.Point(0, 0)
-        Me.HeaderGroupLabel.Margin = New System.Windows.Forms.Padding(0)
-        Me.HeaderGroupLabel.Name = "lblHG"
-        Me.HeaderGroupLabel.Size = New System.Drawing.Size(90, 25)
-        Me.HeaderGroupLabel.TabIndex = 365
-        Me.HeaderGroupLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StandardLabelGroup.BackColor = System.Drawing.Color.MistyRose
+        Me.StandardLabelGroup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.StandardLabelGroup.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.StandardLabelGroup.Location = New System.Drawing.Point(0, 0)
+        Me.StandardLabelGroup.Margin = New System.Windows.Forms.Padding(0)
+        Me.StandardLabelGroup.Name = "lblHG"
+        Me.StandardLabelGroup.Size = New System.Drawing.Size(90, 25)
+        Me.StandardLabelGroup.TabIndex = 365
+        Me.StandardLabelGroup.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'DoubleHeaderGroupLabel
+        'StandardHighLabelGroup
         '
-        Me.DoubleHeaderGroupLabel.BackColor = System.Drawing.Color.MistyRose
-        Me.DoubleHeaderGroupLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DoubleHeaderGroupLabel.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.DoubleHeaderGroupLabel.Location = New System.Drawing.Point(112, 0)
-        Me.DoubleHeaderGroupLabel.Margin = New System.Windows.Forms.Padding(0)
-        Me.DoubleHeaderGroupLabel.Name = "lblHHG"
-        Me.DoubleHeaderGroupLabel.Size = New System.Drawing.Size(67, 25)
-        Me.DoubleHeaderGroupLabel.TabIndex = 369
-        Me.DoubleHeaderGroupLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StandardHighLabelGroup.BackColor = System.Drawing.Color.MistyRose
+        Me.StandardHighLabelGroup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.StandardHighLabelGroup.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.StandardHighLabelGroup.Location = New System.Drawing.Point(112, 0)
+        Me.StandardHighLabelGroup.Margin = New System.Windows.Forms.Padding(0)
+        Me.StandardHighLabelGroup.Name = "lblHHG"
+        Me.StandardHighLabelGroup.Size = New System.Drawing.Size(67, 25)
+        Me.StandardHighLabelGroup.TabIndex = 369
+        Me.StandardHighLabelGroup.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label37
         '

@@ -48,18 +48,18 @@ Partial Class HyokaInputf01
     Friend WithEvents tlpHyojunM As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents PageLabel1 As System.Windows.Forms.Label
-    Friend WithEvents PageLabel2 As System.Windows.Forms.Label
-    Friend WithEvents PageGroupLabel As System.Windows.Forms.Label
-    Friend WithEvents HeaderLabel2 As System.Windows.Forms.Label
+    Friend WithEvents lblP1 As System.Windows.Forms.Label
+    Friend WithEvents lblP2 As System.Windows.Forms.Label
+    Friend WithEvents lblPG As System.Windows.Forms.Label
+    Friend WithEvents StandardLabel2 As System.Windows.Forms.Label
     Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents DoubleHeaderLabel2 As System.Windows.Forms.Label
+    Friend WithEvents StandardHighLabel2 As System.Windows.Forms.Label
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents Label26 As System.Windows.Forms.Label
     Friend WithEvents Label37 As System.Windows.Forms.Label
-    Friend WithEvents HeaderGroupLabel As System.Windows.Forms.Label
+    Friend WithEvents StandardLabelGroup As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents DoubleHeaderGroupLabel As System.Windows.Forms.Label
+    Friend WithEvents StandardHighLabelGroup As System.Windows.Forms.Label
     Friend WithEvents tlpQPoint As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents QuestionLabelQ100 As System.Windows.Forms.Label
     Friend WithEvents MeasureLabelM010 As System.Windows.Forms.Label

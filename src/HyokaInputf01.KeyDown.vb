@@ -1014,15 +1014,15 @@ Partial Public Class HyokaInputf01
             QuestionLabelQ051.Text = "-"
             QuestionLabelQ121.Text = "-"
             '集計結果
-            PageLabel1.Text = CStr(0)
-            PageLabel2.Text = CStr(0)
-            PageGroupLabel.Text = CStr(0)
-            HyojunLabel1.Text = ""
-            HighStandardLabel1.Text = ""
-            HeaderLabel2.Text = ""
-            DoubleHeaderLabel2.Text = ""
-            HeaderGroupLabel.Text = ""
-            DoubleHeaderGroupLabel.Text = ""
+            lblP1.Text = CStr(0)
+            lblP2.Text = CStr(0)
+            lblPG.Text = CStr(0)
+            StandardLabel1.Text = ""
+            StandardHighLabel1.Text = ""
+            StandardLabel2.Text = ""
+            StandardHighLabel2.Text = ""
+            StandardLabelGroup.Text = ""
+            StandardHighLabelGroup.Text = ""
             ' The pointer and the focused panel are reset together, so the next-question key
             ' starts again at Q010.
             pvsQNext = "cmdQ010"

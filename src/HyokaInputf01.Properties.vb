@@ -159,11 +159,11 @@ Partial Public Class HyokaInputf01
         If IsNumeric(lblQ130.Text) Then
             p2 = p2 + CInt(lblQ130.Text)
         End If
-        PageLabel1.Text = p1.ToString
-        PageLabel2.Text = p2.ToString
+        lblP1.Text = p1.ToString
+        lblP2.Text = p2.ToString
         ' The grand total is always the sum of the two subtotals just shown, never a separate
         ' count.
-        PageGroupLabel.Text = (p1 + p2).ToString
+        lblPG.Text = (p1 + p2).ToString
 
     End Sub
 

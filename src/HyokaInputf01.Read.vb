@@ -306,19 +306,19 @@ Partial Public Class HyokaInputf01
                         If objReade.HasRows = True Then
                             objReade.Read()
                             ' Values are shown with one decimal, e.g. 7 shows as "7.0".
-                            HyojunLabel1.Text = Format(objReade("st1"), "#0.0")
-                            HighStandardLabel1.Text = Format(objReade("sth1"), "#0.0")
-                            HeaderLabel2.Text = Format(objReade("st2"), "#0.0")
-                            DoubleHeaderLabel2.Text = Format(objReade("sth2"), "#0.0")
-                            HeaderGroupLabel.Text = Format(objReade("st3"), "#0.0")
-                            DoubleHeaderGroupLabel.Text = Format(objReade("sth3"), "#0.0")
+                            StandardLabel1.Text = Format(objReade("st1"), "#0.0")
+                            StandardHighLabel1.Text = Format(objReade("sth1"), "#0.0")
+                            StandardLabel2.Text = Format(objReade("st2"), "#0.0")
+                            StandardHighLabel2.Text = Format(objReade("sth2"), "#0.0")
+                            StandardLabelGroup.Text = Format(objReade("st3"), "#0.0")
+                            StandardHighLabelGroup.Text = Format(objReade("sth3"), "#0.0")
                         Else
-                            HyojunLabel1.Text = ""
-                            HighStandardLabel1.Text = ""
-                            HeaderLabel2.Text = ""
-                            DoubleHeaderLabel2.Text = ""
-                            HeaderGroupLabel.Text = ""
-                            DoubleHeaderGroupLabel.Text = ""
+                            StandardLabel1.Text = ""
+                            StandardHighLabel1.Text = ""
+                            StandardLabel2.Text = ""
+                            StandardHighLabel2.Text = ""
+                            StandardLabelGroup.Text = ""
+                            StandardHighLabelGroup.Text = ""
                         End If
                     End If
                 Else

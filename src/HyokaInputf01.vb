@@ -16,10 +16,10 @@ Partial Public Class HyokaInputf01
     Friend WithEvents lblQ090 As System.Windows.Forms.Label
     Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents Label47 As System.Windows.Forms.Label
-    Friend WithEvents HighStandardLabel1 As System.Windows.Forms.Label
+    Friend WithEvents StandardHighLabel1 As System.Windows.Forms.Label
     Friend WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents tlpHyojun1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents HyojunLabel1 As System.Windows.Forms.Label
+    Friend WithEvents StandardLabel1 As System.Windows.Forms.Label
     Friend WithEvents tlpHyojun2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents tlpHyojunG As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents uctShogaimei As ShogaiHyoka.UserCtrl.RestrictedTextBox

@@ -68,7 +68,7 @@ Public Class BiTests
 
     ' The points as shown under the headers Q1 .. Q13 from left to right, then the subtotals and total.
     Private Shared Function Points(ByVal f As HyokaInputf01) As String
-        Return String.Join(" ", f.tlpQPoint.Controls.Cast(Of Control).Where(Function(c) c.Name.StartsWith("lblQ")).OrderBy(Function(c) c.Left).Select(Function(c) c.Text)) & " | " & f.PageLabel1.Text & " " & f.PageLabel2.Text & " " & f.PageGroupLabel.Text
+        Return String.Join(" ", f.tlpQPoint.Controls.Cast(Of Control).Where(Function(c) c.Name.StartsWith("lblQ")).OrderBy(Function(c) c.Left).Select(Function(c) c.Text)) & " | " & f.lblP1.Text & " " & f.lblP2.Text & " " & f.lblPG.Text
     End Function
 
     ' A mouse click focuses the button before it acts.
@@ -98,7 +98,7 @@ Public Class BiTests
         Dim messages = Run(f, Sub()
                                   Click(f.cmdKanjaIdSel)
                                   Click(f.cmdKanjaStart)
-                                  shown = f.EdaNumberInput.Text & " " & f.uctKanjaNm.Text & " " & f.HyojunLabel1.Text & " " & f.HighStandardLabel1.Text
+                                  shown = f.EdaNumberInput.Text & " " & f.uctKanjaNm.Text & " " & f.StandardLabel1.Text & " " & f.StandardHighLabel1.Text
                                   f.uctByomei.Text = "脳梗塞" : f.uctShogaimei.Text = "片麻痺"
                                   Answer(f, "012010120120100")
                                   Tool(f, 9)
@@ -321,7 +321,7 @@ Public Class BiTests
                    f.ucdChosaYmd.ucDate = #6/9/2026#
                    f.uctKanjaId.Text = "A00003"
                    Click(f.cmdKanjaStart)
-                   shown = f.ucnNenrei.Text & " " & f.HyojunLabel1.Text
+                   shown = f.ucnNenrei.Text & " " & f.StandardLabel1.Text
                    Tool(f, 0)
                End Sub, {DialogResult.Yes})
         Assert.Equal("74 40.5", shown)
