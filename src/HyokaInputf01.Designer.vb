@@ -129,7 +129,7 @@ Partial Class HyokaInputf01
         Me.uctKanjaId = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.ucdChosaYmd = New ShogaiHyoka.UserCtrl.DateTextBox
         Me.uctChosaNen = New ShogaiHyoka.UserCtrl.RestrictedTextBox
-        Me.EdaNumberInput = New ShogaiHyoka.UserCtrl.NumericTextBox
+        Me.ucnEdaNo = New ShogaiHyoka.UserCtrl.NumericTextBox
         Me.uctShogaimei = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.uctByomei = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.ucHyokaInputf011 = New ShogaiHyoka.HyokaInputf011
@@ -1741,26 +1741,26 @@ Partial Class HyokaInputf01
         Me.uctChosaNen.ucReadOnlyColor = System.Drawing.Color.Empty
         Me.uctChosaNen.ucZeroFill = False
         '
-        'EdaNumberInput
+        'ucnEdaNo
         '
-        Me.EdaNumberInput.BackColor = System.Drawing.SystemColors.Window
-        Me.EdaNumberInput.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.EdaNumberInput.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.EdaNumberInput.Location = New System.Drawing.Point(607, 67)
-        Me.EdaNumberInput.Name = "ucnEdaNo"
-        Me.EdaNumberInput.Size = New System.Drawing.Size(37, 23)
-        Me.EdaNumberInput.TabIndex = 367
-        Me.EdaNumberInput.TabStop = False
-        Me.EdaNumberInput.Tag = "CL"
-        Me.EdaNumberInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.EdaNumberInput.ucBeep = False
-        Me.EdaNumberInput.ucComma = False
-        Me.EdaNumberInput.ucEmptToZero = False
-        Me.EdaNumberInput.ucFocusColor = System.Drawing.Color.Empty
-        Me.EdaNumberInput.ucFocusFontStyleBold = False
-        Me.EdaNumberInput.ucMax値 = CType(999, Long)
-        Me.EdaNumberInput.ucMin値 = CType(0, Long)
-        Me.EdaNumberInput.ucReadOnlyColor = System.Drawing.SystemColors.Control
+        Me.ucnEdaNo.BackColor = System.Drawing.SystemColors.Window
+        Me.ucnEdaNo.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ucnEdaNo.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.ucnEdaNo.Location = New System.Drawing.Point(607, 67)
+        Me.ucnEdaNo.Name = "ucnEdaNo"
+        Me.ucnEdaNo.Size = New System.Drawing.Size(37, 23)
+        Me.ucnEdaNo.TabIndex = 367
+        Me.ucnEdaNo.TabStop = False
+        Me.ucnEdaNo.Tag = "CL"
+        Me.ucnEdaNo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ucnEdaNo.ucBeep = False
+        Me.ucnEdaNo.ucComma = False
+        Me.ucnEdaNo.ucEmptToZero = False
+        Me.ucnEdaNo.ucFocusColor = System.Drawing.Color.Empty
+        Me.ucnEdaNo.ucFocusFontStyleBold = False
+        Me.ucnEdaNo.ucMax値 = CType(999, Long)
+        Me.ucnEdaNo.ucMin値 = CType(0, Long)
+        Me.ucnEdaNo.ucReadOnlyColor = System.Drawing.SystemColors.Control
         '
         'uctShogaimei
         '
@@ -1935,7 +1935,7 @@ Partial Class HyokaInputf01
         Me.Controls.Add(Me.uctKanjaId)
         Me.Controls.Add(Me.ucdChosaYmd)
         Me.Controls.Add(Me.uctChosaNen)
-        Me.Controls.Add(Me.EdaNumberInput)
+        Me.Controls.Add(Me.ucnEdaNo)
         Me.Controls.Add(Me.uctShogaimei)
         Me.Controls.Add(Me.uctByomei)
         Me.Controls.Add(Me.Label8)

@@ -127,7 +127,7 @@ Partial Public Class HyokaInputf01
     End Sub
 
     '枝番号キー入力処理
-    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EdaNumberInput.KeyDown
+    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ucnEdaNo.KeyDown
 
         Call pvsub_ucnEdaNo_KeyDown(e.KeyValue, e.Shift)
 
@@ -458,7 +458,7 @@ Partial Public Class HyokaInputf01
                     pvfnc_KanjaIdChk()
                     ' The branch number is filled after the ID check, and neither check result
                     ' stops the view path.
-                    Me.EdaNumberInput.Text = pviEdaNo
+                    Me.ucnEdaNo.Text = pviEdaNo
                     '枝番号 チェック
                     ValidateEntry()
 
@@ -499,7 +499,7 @@ Partial Public Class HyokaInputf01
                     ' the mode is reset to "" and registration opens with an empty form.
                     If pvfnc_KanjaIdChk() = True Then
                         '関係者ID チェック 
-                        Me.EdaNumberInput.Text = pviEdaNo
+                        Me.ucnEdaNo.Text = pviEdaNo
                         ' When ValidateEntry returns False the screen falls back to the
                         ' registration menu (2). That menu clears the form and sets the current
                         ' date, so the handed-over values must be written again after it.
@@ -517,7 +517,7 @@ Partial Public Class HyokaInputf01
                             '関係者ID チェック
                             If pvfnc_KanjaIdChk() = True Then
 
-                                Me.EdaNumberInput.Text = pviEdaNo
+                                Me.ucnEdaNo.Text = pviEdaNo
 
                                 '枝番号 チェック
                                 If ValidateEntry() = False Then
@@ -610,7 +610,7 @@ Partial Public Class HyokaInputf01
                         ' In delete mode a False from ValidateEntry returns to registration. True
                         ' locks the inputs with 20 and leaves focus on the toolbar, which is the
                         ' reverse of the add and change branch.
-                        Me.EdaNumberInput.Text = pviEdaNo
+                        Me.ucnEdaNo.Text = pviEdaNo
                         '枝番号 チェック
 
                         If ValidateEntry() = False Then
@@ -1196,7 +1196,7 @@ Partial Public Class HyokaInputf01
                     Else
 
                         '枝番号へフォーカス
-                        With Me.EdaNumberInput
+                        With Me.ucnEdaNo
                             .Focus()
                             .SelectAll()
                         End With
@@ -1219,7 +1219,7 @@ Partial Public Class HyokaInputf01
                     Else
 
                         '枝番号へフォーカス
-                        With Me.EdaNumberInput
+                        With Me.ucnEdaNo
                             .Focus()
                             .SelectAll()
                         End With
@@ -1251,7 +1251,7 @@ Partial Public Class HyokaInputf01
                 Else
 
                     '枝番号へフォーカス
-                    With Me.EdaNumberInput
+                    With Me.ucnEdaNo
                         .Focus()
                         .SelectAll()
                     End With
@@ -1391,7 +1391,7 @@ Partial Public Class HyokaInputf01
                             Me.ucdChosaYmd.Text = .pChosaYmd
                             Me.uctChosaNen.Text = .pChosaNen
                             Me.uctKanjaId.Text = .pKanjaId
-                            Me.EdaNumberInput.Text = .pEdaNo
+                            Me.ucnEdaNo.Text = .pEdaNo
 
                             '次の項目へ
                             Call Me.pvsub_uctKanjaId_KeyDown(piKeyValue, pbShift)

@@ -95,7 +95,7 @@ Partial Public Class HyokaInputf01
                 .Parameters.Add("@koshin_ymd", OleDbType.Date)
                 .Parameters("@chosa_nen").Value = CInt(Me.uctChosaNen.Text)
                 .Parameters("@kanja_id").Value = Me.uctKanjaId.Text
-                .Parameters("@eda_no").Value = CInt(Me.EdaNumberInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(Me.ucnEdaNo.ucValue)
                 .Parameters("@chosa_ymd").Value = Me.ucdChosaYmd.ucDateTimeValue
                 .Parameters("@q010").Value = CInt(Me.QuestionLabelQ010.Text)
                 .Parameters("@q020").Value = CInt(Me.QuestionLabelQ020.Text)
@@ -305,7 +305,7 @@ Partial Public Class HyokaInputf01
                 .Parameters("@koshin_ymd").Value = Now
                 .Parameters("@chosa_nen").Value = CInt(Me.uctChosaNen.Text)
                 .Parameters("@kanja_id").Value = Me.uctKanjaId.Text
-                .Parameters("@eda_no").Value = CInt(Me.EdaNumberInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(Me.ucnEdaNo.ucValue)
             End With
 
             'SQL実行
@@ -372,7 +372,7 @@ Partial Public Class HyokaInputf01
                 .Parameters.Add("@eda_no", OleDbType.Integer)
                 .Parameters("@chosa_nen").Value = CInt(Me.uctChosaNen.Text)
                 .Parameters("@kanja_id").Value = Me.uctKanjaId.Text
-                .Parameters("@eda_no").Value = CInt(Me.EdaNumberInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(Me.ucnEdaNo.ucValue)
             End With
 
             'SQL実行

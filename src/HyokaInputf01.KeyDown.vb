@@ -93,9 +93,9 @@ Partial Public Class HyokaInputf01
                                 ' Outside add mode the branch number decides the flow. While it is
                                 ' editable, the whole entry is checked and confirmed here. When it
                                 ' is read-only, focus only moves on to the survey year.
-                                If EdaNumberInput.ReadOnly = False Then
+                                If ucnEdaNo.ReadOnly = False Then
                                     If ValidateEntry() = False Then
-                                        With EdaNumberInput
+                                        With ucnEdaNo
                                             .Focus()
                                             .SelectAll()
                                         End With
@@ -151,7 +151,7 @@ Partial Public Class HyokaInputf01
                         ' This is the same branch-number test as on the confirming path. An
                         ' editable branch number sends focus to the year; a read-only one skips to
                         ' the disease name.
-                        If EdaNumberInput.ReadOnly = False Then
+                        If ucnEdaNo.ReadOnly = False Then
                             '   調査年へ張り付き
                             With uctChosaNen
                                 .Focus()
@@ -178,7 +178,7 @@ Partial Public Class HyokaInputf01
                         End With
                     Else
                         '   枝番へ張り付き
-                        With EdaNumberInput
+                        With ucnEdaNo
                             .Focus()
                             .SelectAll()
                         End With
@@ -697,7 +697,7 @@ Partial Public Class HyokaInputf01
                     ' pvsJiShori and these values are what is read after Close. The year box must
                     ' hold a number and the branch value must convert with CInt at this point.
                     pvsKanjaId = uctKanjaId.Text
-                    pviEdaNo = CInt(EdaNumberInput.ucValue)
+                    pviEdaNo = CInt(ucnEdaNo.ucValue)
                     ' The form closes only after every return value has been stored.
                     Call Me.Close()
 
@@ -769,7 +769,7 @@ Partial Public Class HyokaInputf01
                     '調査年
                     pviChosaNen = CInt(uctChosaNen.Text)
                     pvsKanjaId = uctKanjaId.Text
-                    pviEdaNo = CInt(EdaNumberInput.ucValue)
+                    pviEdaNo = CInt(ucnEdaNo.ucValue)
                     Call Me.Close()
 
                 Case 2
@@ -938,7 +938,7 @@ Partial Public Class HyokaInputf01
                         ucdChosaYmd.ReadOnly = pbEna
                     Case 22
                         uctChosaNen.ReadOnly = pbEna
-                        EdaNumberInput.ReadOnly = pbEna
+                        ucnEdaNo.ReadOnly = pbEna
                     Case 30
                         With Me
                             '氏名

@@ -55,9 +55,9 @@ Partial Public Class HyokaInputf01
 
                     ' The proposed record number is the highest number plus one, e.g. rows 1 and 3
                     ' give 4.
-                    EdaNumberInput.Text = pvoComProc.pufnc_DBNullToZero(objReade("eda_no")) + 1
+                    ucnEdaNo.Text = pvoComProc.pufnc_DBNullToZero(objReade("eda_no")) + 1
                 Else
-                    EdaNumberInput.Text = 1
+                    ucnEdaNo.Text = 1
                 End If
             End If
         Catch ex As Exception
@@ -120,7 +120,7 @@ Partial Public Class HyokaInputf01
                 .Parameters.Add("@eda_no", OleDbType.Integer)
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = EdaNumberInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
             End With
 
             'データ取得
@@ -389,7 +389,7 @@ Partial Public Class HyokaInputf01
                 .Parameters.Add("@eda_no", OleDbType.Integer)
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = EdaNumberInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
             End With
 
             'データ取得
@@ -457,7 +457,7 @@ Partial Public Class HyokaInputf01
                 .Parameters.Add("@eda_no", OleDbType.Integer)
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = EdaNumberInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
             End With
 
             'データ取得

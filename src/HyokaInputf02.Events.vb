@@ -69,7 +69,7 @@ Partial Public Class HyokaInputf02
     End Property
 
     ''' <summary>
-    ''' Setting this does not touch BranchNoInput, so the text box and this value can differ. There
+    ''' Setting this does not touch ucnEdaNo, so the text box and this value can differ. There
     ''' is no range check, so zero or negative numbers are kept as given.
     ''' </summary>
     Public Property pEdaNo() As Integer
@@ -124,7 +124,7 @@ Partial Public Class HyokaInputf02
     End Sub
 
     '枝番キー入力処理
-    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BranchNoInput.KeyDown
+    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ucnEdaNo.KeyDown
         pvsub_ucnEdaNo_KeyDown(e.KeyValue, e.Shift)
     End Sub
 

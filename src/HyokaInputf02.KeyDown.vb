@@ -53,7 +53,7 @@ Partial Public Class HyokaInputf02
                 uctChosaNen.Text = pviChosaNen.ToString
                 uctKanjaId.Text = pvsKanjaId
                 pvfnc_KanjaIdChk()
-                BranchNoInput.Text = CStr(pviEdaNo)
+                ucnEdaNo.Text = CStr(pviEdaNo)
                 pvfnc_EdaNoChk()
 
             Case PVS_MENU_ADD, PVS_MENU_UPD
@@ -65,13 +65,13 @@ Partial Public Class HyokaInputf02
                     pvsub_ToolMenu(PVI_MENU_ADD)
                     Exit Sub
                 End If
-                BranchNoInput.Text = CStr(pviEdaNo)
+                ucnEdaNo.Text = CStr(pviEdaNo)
                 If Not pvfnc_EdaNoChk() Then
                     pvsub_ToolMenu(PVI_MENU_ADD)
                     ucdChosaYmd.ucDate = pvoChosaYmd
                     uctChosaNen.Text = CStr(DatePart(DateInterval.Year, ucdChosaYmd.ucDateTimeValue))
                     uctKanjaId.Text = pvsKanjaId
-                    BranchNoInput.Text = CStr(pviEdaNo)
+                    ucnEdaNo.Text = CStr(pviEdaNo)
                     ' 新規では、患者ＩＤが使えないかそのキーのデータが既にある時は開始しない
                     If Not pvfnc_KanjaIdChk() OrElse pvfnc_EdaNoChk() Then
                         pvsShoriMode = ""
@@ -84,7 +84,7 @@ Partial Public Class HyokaInputf02
                 pvsub_ToolMenu(PVI_MENU_DEL)
                 uctChosaNen.Text = pviChosaNen.ToString
                 uctKanjaId.Text = pvsKanjaId
-                BranchNoInput.Text = CStr(pviEdaNo)
+                ucnEdaNo.Text = CStr(pviEdaNo)
                 If Not pvfnc_KanjaIdChk() OrElse Not pvfnc_EdaNoChk() Then
                     pvsShoriMode = ""
                     pvsub_ToolMenu(PVI_MENU_ADD)
@@ -363,7 +363,7 @@ Partial Public Class HyokaInputf02
                         cmdKanjaStart.Focus()
                     Else
                         ' 枝番へ移動
-                        With BranchNoInput
+                        With ucnEdaNo
                             .Focus()
                             .SelectAll()
                         End With
@@ -377,7 +377,7 @@ Partial Public Class HyokaInputf02
                         End With
                     Else
                         ' 枝番へ移動
-                        With BranchNoInput
+                        With ucnEdaNo
                             .Focus()
                             .SelectAll()
                         End With
@@ -400,7 +400,7 @@ Partial Public Class HyokaInputf02
 
                 Else
                     ' 枝番へ移動
-                    With BranchNoInput
+                    With ucnEdaNo
                         .Focus()
                         .SelectAll()
                     End With
@@ -518,7 +518,7 @@ Partial Public Class HyokaInputf02
                             ucdChosaYmd.Text = CStr(.pChosaYmd)
                             uctChosaNen.Text = CStr(.pChosaNen)
                             uctKanjaId.Text = .pKanjaId
-                            BranchNoInput.Text = CStr(.pEdaNo)
+                            ucnEdaNo.Text = CStr(.pEdaNo)
                             pvsub_uctKanjaId_KeyDown(piKeyValue, pbShift)
                             ' Runs even if the ID check in the previous call failed, since that
                             ' call returns nothing. While the ID is still editable, focus ends on
@@ -636,10 +636,10 @@ Partial Public Class HyokaInputf02
                     Else
                         ' A read-only branch number sends focus to the serial number instead of
                         ' unlocking input.
-                        If Not BranchNoInput.ReadOnly Then
+                        If Not ucnEdaNo.ReadOnly Then
                             If Not pvfnc_EdaNoChk() Then
                                 '枝番へ移動
-                                With BranchNoInput
+                                With ucnEdaNo
                                     .Focus()
                                     .SelectAll()
                                 End With
@@ -683,7 +683,7 @@ Partial Public Class HyokaInputf02
                         .SelectAll()
                     End With
                 Else
-                    If Not BranchNoInput.ReadOnly Then
+                    If Not ucnEdaNo.ReadOnly Then
                         ' 連番へ
                         With uctChosaNen
                             .Focus()
@@ -707,7 +707,7 @@ Partial Public Class HyokaInputf02
                     End With
                 Else
                     ' 枝番へ移動
-                    With BranchNoInput
+                    With ucnEdaNo
                         .Focus()
                         .SelectAll()
                     End With
@@ -1264,7 +1264,7 @@ Partial Public Class HyokaInputf02
                 ' number must hold whole numbers before the move.
                 pviChosaNen = CInt(uctChosaNen.Text)
                 pvsKanjaId = uctKanjaId.Text
-                pviEdaNo = CInt(BranchNoInput.ucValue)
+                pviEdaNo = CInt(ucnEdaNo.ucValue)
 
                 '画面を閉じる
                 Me.Close()
@@ -1336,7 +1336,7 @@ Partial Public Class HyokaInputf02
                 ' As in the BI move, CInt needs whole numbers in the serial and branch fields.
                 pviChosaNen = CInt(uctChosaNen.Text)
                 pvsKanjaId = uctKanjaId.Text
-                pviEdaNo = CInt(BranchNoInput.ucValue)
+                pviEdaNo = CInt(ucnEdaNo.ucValue)
 
                 '画面を閉じる
                 Me.Close()
@@ -1515,7 +1515,7 @@ Partial Public Class HyokaInputf02
 
             Case 22          ' 連番、枝番
                 uctChosaNen.ReadOnly = (pbEna)
-                BranchNoInput.ReadOnly = (pbEna)
+                ucnEdaNo.ReadOnly = (pbEna)
 
             Case 30        ' 入力コントロール項目
                 uctKanjaNm.Enabled = (pbEna)

@@ -82,7 +82,7 @@ Partial Public Class HyokaInputf02
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 ' The parameter size limits the patient ID sent to six characters.
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = BranchNoInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
             End With
 
             '患者票データの読み込み
@@ -500,7 +500,7 @@ END_PROC:
                 ' パラメータの値を設定
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = BranchNoInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
             End With
 
             '患者票データの読み込み
@@ -633,7 +633,7 @@ END_PROC:
                 ' パラメータの値を設定
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = BranchNoInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
             End With
 
             'SDLﾃﾞｰﾀの読み込み

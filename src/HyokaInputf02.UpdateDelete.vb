@@ -157,7 +157,7 @@ Partial Public Class HyokaInputf02
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
                 ' The entry number is the third part of the key, and together with year and
                 ' patient ID it selects exactly one assessment row.
-                .Parameters("@eda_no").Value = CInt(BranchNoInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(ucnEdaNo.ucValue)
             End With
 
             ''SQL実行
@@ -237,7 +237,7 @@ Partial Public Class HyokaInputf02
 
                 .Parameters("@chosa_nen").Value = CInt(uctChosaNen.Text)
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = CInt(BranchNoInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(ucnEdaNo.ucValue)
             End With
 
             ''SQL実行
@@ -280,7 +280,7 @@ Partial Public Class HyokaInputf02
     ''********************************************************************************
     Private Function pvfnc_FaiCountRead() As Boolean
         ' Proposes the next entry number for the year and patient on screen and writes it into
-        ' BranchNoInput.
+        ' ucnEdaNo.
         Dim rdMain As OleDbDataReader = Nothing                                 ''//リーダー
         Dim blnErr As Boolean
         Dim cnMain As OleDbConnection = New OleDbConnection()                   ''//コネクト
@@ -330,9 +330,9 @@ Partial Public Class HyokaInputf02
             ''データ件数取得可否チェック
             If rdMain.HasRows = True Then
                 rdMain.Read()
-                BranchNoInput.Text = pvoComProc.pufnc_DBNullToZero(rdMain("eda_no")) + 1
+                ucnEdaNo.Text = pvoComProc.pufnc_DBNullToZero(rdMain("eda_no")) + 1
             Else
-                BranchNoInput.Text = 1
+                ucnEdaNo.Text = 1
             End If
         Catch ex As Exception
             MsgBox("FAIﾃﾞｰﾀ件数取得" & _exceptionEditor.pufnc_ExceptionEdit(ex), MsgBoxStyle.Critical, "System Error")

@@ -153,7 +153,7 @@ Partial Class HyokaInputf02
         Me.uctKanjaId = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.ucdChosaYmd = New ShogaiHyoka.UserCtrl.DateTextBox
         Me.uctChosaNen = New ShogaiHyoka.UserCtrl.RestrictedTextBox
-        Me.BranchNoInput = New ShogaiHyoka.UserCtrl.NumericTextBox
+        Me.ucnEdaNo = New ShogaiHyoka.UserCtrl.NumericTextBox
         Me.uctShogaimei = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.uctByomei = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.ucnEndNenrei = New ShogaiHyoka.UserCtrl.NumericTextBox
@@ -2114,26 +2114,26 @@ Partial Class HyokaInputf02
         Me.uctChosaNen.ucReadOnlyColor = System.Drawing.Color.Empty
         Me.uctChosaNen.ucZeroFill = False
         '
-        'BranchNoInput
+        'ucnEdaNo
         '
-        Me.BranchNoInput.BackColor = System.Drawing.SystemColors.Window
-        Me.BranchNoInput.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.BranchNoInput.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.BranchNoInput.Location = New System.Drawing.Point(607, 67)
-        Me.BranchNoInput.Name = "ucnEdaNo"
-        Me.BranchNoInput.Size = New System.Drawing.Size(37, 23)
-        Me.BranchNoInput.TabIndex = 367
-        Me.BranchNoInput.TabStop = False
-        Me.BranchNoInput.Tag = "CL"
-        Me.BranchNoInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.BranchNoInput.ucBeep = False
-        Me.BranchNoInput.ucComma = False
-        Me.BranchNoInput.ucEmptToZero = False
-        Me.BranchNoInput.ucFocusColor = System.Drawing.Color.Empty
-        Me.BranchNoInput.ucFocusFontStyleBold = False
-        Me.BranchNoInput.ucMax値 = CType(999, Long)
-        Me.BranchNoInput.ucMin値 = CType(0, Long)
-        Me.BranchNoInput.ucReadOnlyColor = System.Drawing.SystemColors.Control
+        Me.ucnEdaNo.BackColor = System.Drawing.SystemColors.Window
+        Me.ucnEdaNo.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ucnEdaNo.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.ucnEdaNo.Location = New System.Drawing.Point(607, 67)
+        Me.ucnEdaNo.Name = "ucnEdaNo"
+        Me.ucnEdaNo.Size = New System.Drawing.Size(37, 23)
+        Me.ucnEdaNo.TabIndex = 367
+        Me.ucnEdaNo.TabStop = False
+        Me.ucnEdaNo.Tag = "CL"
+        Me.ucnEdaNo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ucnEdaNo.ucBeep = False
+        Me.ucnEdaNo.ucComma = False
+        Me.ucnEdaNo.ucEmptToZero = False
+        Me.ucnEdaNo.ucFocusColor = System.Drawing.Color.Empty
+        Me.ucnEdaNo.ucFocusFontStyleBold = False
+        Me.ucnEdaNo.ucMax値 = CType(999, Long)
+        Me.ucnEdaNo.ucMin値 = CType(0, Long)
+        Me.ucnEdaNo.ucReadOnlyColor = System.Drawing.SystemColors.Control
         '
         'uctShogaimei
         '
@@ -2298,7 +2298,7 @@ Partial Class HyokaInputf02
         Me.Controls.Add(Me.uctKanjaId)
         Me.Controls.Add(Me.ucdChosaYmd)
         Me.Controls.Add(Me.uctChosaNen)
-        Me.Controls.Add(Me.BranchNoInput)
+        Me.Controls.Add(Me.ucnEdaNo)
         Me.Controls.Add(Me.uctShogaimei)
         Me.Controls.Add(Me.uctByomei)
         Me.Controls.Add(Me.Label8)

@@ -27,7 +27,7 @@ Partial Public Class HyokaInputf02
     Friend WithEvents uctByomei As ShogaiHyoka.UserCtrl.RestrictedTextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents BranchNoInput As ShogaiHyoka.UserCtrl.NumericTextBox
+    Friend WithEvents ucnEdaNo As ShogaiHyoka.UserCtrl.NumericTextBox
     Friend WithEvents cmdQ010 As System.Windows.Forms.Button
     Friend WithEvents cmdQ020 As System.Windows.Forms.Button
     Friend WithEvents cmdQ030 As System.Windows.Forms.Button

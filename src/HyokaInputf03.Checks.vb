@@ -588,7 +588,7 @@ Partial Public Class HyokaInputf03
                 ' error and nothing is inserted.
                 .Parameters("@chosa_nen").Value = CInt(uctChosaNen.Text)
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = CInt(BranchNumberInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(ucnEdaNo.ucValue)
                 .Parameters("@chosa_ymd").Value = ucdChosaYmd.ucDateTimeValue
                 .Parameters("@q010").Value = CInt(lblQ010.Text)
                 .Parameters("@q020").Value = CInt(lblQ020.Text)

@@ -142,7 +142,7 @@ Partial Class HyokaInputf03
         Me.uctKanjaId = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.ucdChosaYmd = New ShogaiHyoka.UserCtrl.DateTextBox
         Me.uctChosaNen = New ShogaiHyoka.UserCtrl.RestrictedTextBox
-        Me.BranchNumberInput = New ShogaiHyoka.UserCtrl.NumericTextBox
+        Me.ucnEdaNo = New ShogaiHyoka.UserCtrl.NumericTextBox
         Me.uctShogaimei = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.uctByomei = New ShogaiHyoka.UserCtrl.RestrictedTextBox
         Me.ucnEndNenrei = New ShogaiHyoka.UserCtrl.NumericTextBox
@@ -1937,26 +1937,26 @@ Partial Class HyokaInputf03
         Me.uctChosaNen.ucReadOnlyColor = System.Drawing.Color.Empty
         Me.uctChosaNen.ucZeroFill = False
         '
-        'BranchNumberInput
+        'ucnEdaNo
         '
-        Me.BranchNumberInput.BackColor = System.Drawing.SystemColors.Window
-        Me.BranchNumberInput.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.BranchNumberInput.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.BranchNumberInput.Location = New System.Drawing.Point(607, 67)
-        Me.BranchNumberInput.Name = "ucnEdaNo"
-        Me.BranchNumberInput.Size = New System.Drawing.Size(37, 23)
-        Me.BranchNumberInput.TabIndex = 367
-        Me.BranchNumberInput.TabStop = False
-        Me.BranchNumberInput.Tag = "CL"
-        Me.BranchNumberInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.BranchNumberInput.ucBeep = False
-        Me.BranchNumberInput.ucComma = False
-        Me.BranchNumberInput.ucEmptToZero = False
-        Me.BranchNumberInput.ucFocusColor = System.Drawing.Color.Empty
-        Me.BranchNumberInput.ucFocusFontStyleBold = False
-        Me.BranchNumberInput.ucMax値 = CType(999, Long)
-        Me.BranchNumberInput.ucMin値 = CType(0, Long)
-        Me.BranchNumberInput.ucReadOnlyColor = System.Drawing.SystemColors.Control
+        Me.ucnEdaNo.BackColor = System.Drawing.SystemColors.Window
+        Me.ucnEdaNo.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ucnEdaNo.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.ucnEdaNo.Location = New System.Drawing.Point(607, 67)
+        Me.ucnEdaNo.Name = "ucnEdaNo"
+        Me.ucnEdaNo.Size = New System.Drawing.Size(37, 23)
+        Me.ucnEdaNo.TabIndex = 367
+        Me.ucnEdaNo.TabStop = False
+        Me.ucnEdaNo.Tag = "CL"
+        Me.ucnEdaNo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ucnEdaNo.ucBeep = False
+        Me.ucnEdaNo.ucComma = False
+        Me.ucnEdaNo.ucEmptToZero = False
+        Me.ucnEdaNo.ucFocusColor = System.Drawing.Color.Empty
+        Me.ucnEdaNo.ucFocusFontStyleBold = False
+        Me.ucnEdaNo.ucMax値 = CType(999, Long)
+        Me.ucnEdaNo.ucMin値 = CType(0, Long)
+        Me.ucnEdaNo.ucReadOnlyColor = System.Drawing.SystemColors.Control
         '
         'uctShogaimei
         '
@@ -2122,7 +2122,7 @@ Partial Class HyokaInputf03
         Me.Controls.Add(Me.uctKanjaId)
         Me.Controls.Add(Me.ucdChosaYmd)
         Me.Controls.Add(Me.uctChosaNen)
-        Me.Controls.Add(Me.BranchNumberInput)
+        Me.Controls.Add(Me.ucnEdaNo)
         Me.Controls.Add(Me.uctShogaimei)
         Me.Controls.Add(Me.uctByomei)
         Me.Controls.Add(Me.Label8)

@@ -222,7 +222,7 @@ Partial Public Class HyokaInputf03
     '     機能説明：
     '     備考　：
     ' *********************************************************************************
-    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BranchNumberInput.KeyDown
+    Private Sub ucnEdaNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ucnEdaNo.KeyDown
 
         pvsub_ucnEdaNo_KeyDown(e.KeyValue, e.Shift)
 
@@ -619,12 +619,12 @@ Partial Public Class HyokaInputf03
         End Set
     End Property
 
-    Public Property BranchNo() As Integer
+    Public Property pEdaNo() As Integer
         Get
-            Return _branchNo
+            Return pviEdaNo
         End Get
         Set(value As Integer)
-            _branchNo = value
+            pviEdaNo = value
         End Set
     End Property
 
@@ -721,7 +721,7 @@ Partial Public Class HyokaInputf03
                         ' In view mode the results of the patient ID and branch checks are not
                         ' used. The fields are locked and shown whatever the checks return.
                         pvfnc_KanjaIdChk()
-                        BranchNumberInput.Text = _branchNo
+                        ucnEdaNo.Text = pviEdaNo
                         '矛盾チェック
                         pvfnc_EdaNoChk()
                         '入力EnabledOFF
@@ -755,7 +755,7 @@ Partial Public Class HyokaInputf03
                         uctChosaNen.Text = pviChosaNen.ToString
                         uctKanjaId.Text = pvsKanjaId
                         If pvfnc_KanjaIdChk() Then
-                            BranchNumberInput.Text = _branchNo
+                            ucnEdaNo.Text = pviEdaNo
                             If Not pvfnc_EdaNoChk() Then
                                 '追加　調査年度表示
                                 pvsub_ToolMenu(2)
@@ -774,7 +774,7 @@ Partial Public Class HyokaInputf03
                                 If pvfnc_KanjaIdChk() Then
                                     ' Under Option Strict Off the Integer branch number is
                                     ' converted to text. For example, 3 becomes "3".
-                                    BranchNumberInput.Text = _branchNo
+                                    ucnEdaNo.Text = pviEdaNo
                                     '追加のみ下記を実施
                                     If Not pvfnc_EdaNoChk() Then
                                         '入力EnabledOFF
@@ -842,7 +842,7 @@ Partial Public Class HyokaInputf03
                         ' check return True. Either failure clears the mode and leaves a blank new
                         ' entry.
                         If pvfnc_KanjaIdChk() Then
-                            BranchNumberInput.Text = _branchNo
+                            ucnEdaNo.Text = pviEdaNo
                             '矛盾チェック
                             If pvfnc_EdaNoChk() Then
                                 '入力EnabledOFF 
@@ -1311,7 +1311,7 @@ Partial Public Class HyokaInputf03
                                 End With
                             Else
                                 '次の枝番にフォーカス移動
-                                With BranchNumberInput
+                                With ucnEdaNo
                                     .Focus()
                                     'カーソル移動
                                     .SelectAll()
@@ -1329,7 +1329,7 @@ Partial Public Class HyokaInputf03
                             End With
                         Else
                             '枝番にフォーカス移動
-                            With BranchNumberInput
+                            With ucnEdaNo
                                 .Focus()
                                 'カーソル移動
                                 .SelectAll()
@@ -1356,7 +1356,7 @@ Partial Public Class HyokaInputf03
                         End If
                     Else
                         '枝番にフォーカス移動
-                        With BranchNumberInput
+                        With ucnEdaNo
                             .Focus()
                             'カーソル移動
                             .SelectAll()
@@ -1497,7 +1497,7 @@ Partial Public Class HyokaInputf03
                                 ucdChosaYmd.Text = .pChosaYmd
                                 uctChosaNen.Text = .pChosaNen
                                 uctKanjaId.Text = .pKanjaId
-                                BranchNumberInput.Text = .pEdaNo
+                                ucnEdaNo.Text = .pEdaNo
                                 Call pvsub_uctKanjaId_KeyDown(piKeyValue, pbShift)
                                 ' The branch handler runs after the ID handler even when the ID
                                 ' check failed. Its focus move is the one that remains.

@@ -77,9 +77,9 @@ Partial Public Class HyokaInputf03
                                         .SelectAll()
                                     End With
                                 End If
-                            ElseIf (BranchNumberInput.ReadOnly = False) Then
+                            ElseIf (ucnEdaNo.ReadOnly = False) Then
                                 If pvfnc_EdaNoChk() = False Then
-                                    With BranchNumberInput
+                                    With ucnEdaNo
                                         .Focus()
                                         .SelectAll()
                                     End With
@@ -127,7 +127,7 @@ Partial Public Class HyokaInputf03
                             .SelectAll()
                         End With
                     Else
-                        If BranchNumberInput.ReadOnly = False Then
+                        If ucnEdaNo.ReadOnly = False Then
                             With uctChosaNen
                                 .Focus()
                                 .SelectAll()
@@ -148,7 +148,7 @@ Partial Public Class HyokaInputf03
                             .SelectAll()
                         End With
                     Else
-                        With BranchNumberInput
+                        With ucnEdaNo
                             .Focus()
                             .SelectAll()
                         End With
@@ -505,7 +505,7 @@ Partial Public Class HyokaInputf03
                         pvoChosaYmd = ucdChosaYmd.ucDateTimeValue
                         pviChosaNen = CInt(uctChosaNen.Text)
                         pvsKanjaId = uctKanjaId.Text
-                        _branchNo = CInt(BranchNumberInput.ucValue)
+                        pviEdaNo = CInt(ucnEdaNo.ucValue)
                         Me.Close()
                     End If
                 Case eufncFctrlTreat.eufncFctrlTab
@@ -551,7 +551,7 @@ Partial Public Class HyokaInputf03
                         pvoChosaYmd = ucdChosaYmd.ucDateTimeValue
                         pviChosaNen = CInt(uctChosaNen.Text)
                         pvsKanjaId = uctKanjaId.Text
-                        _branchNo = CInt(BranchNumberInput.ucValue)
+                        pviEdaNo = CInt(ucnEdaNo.ucValue)
                         Me.Close()
                     End If
                 Case eufncFctrlTreat.eufncFctrlTab
@@ -688,7 +688,7 @@ Partial Public Class HyokaInputf03
                 ucdChosaYmd.ReadOnly = pbEna
             Case eEnaCtrlGrp.eEnaCtrl_kenKeytilityp
                 uctChosaNen.ReadOnly = pbEna
-                BranchNumberInput.ReadOnly = pbEna
+                ucnEdaNo.ReadOnly = pbEna
             ' All detail fields, the question area and the BI and FAI switch buttons share one
             ' enable flag.
             Case eEnaCtrlGrp.eEnaCtrl_Kaihen

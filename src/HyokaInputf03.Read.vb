@@ -63,7 +63,7 @@ Partial Public Class HyokaInputf03
                 ' Otherwise the exception is caught below and reported.
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = BranchNumberInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
 
             End With
 
@@ -437,7 +437,7 @@ Partial Public Class HyokaInputf03
 
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = BranchNumberInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
 
             End With
 
@@ -549,7 +549,7 @@ Partial Public Class HyokaInputf03
 
                 .Parameters("@chosa_nen").Value = uctChosaNen.Text
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = BranchNumberInput.ucValue
+                .Parameters("@eda_no").Value = ucnEdaNo.ucValue
 
             End With
 

@@ -169,7 +169,7 @@ Partial Public Class HyokaInputf03
                 ' above. The Catch block reports the exception and returns False.
                 .Parameters("@chosa_nen").Value = CInt(uctChosaNen.Text)
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = CInt(BranchNumberInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(ucnEdaNo.ucValue)
 
                 'SQL文の実行
                 If _comDatabase.pufnc_ExecuteNonQuery(ocmDB, "SDL結果更新", rtn) = False Then
@@ -250,7 +250,7 @@ Partial Public Class HyokaInputf03
                 'パラメータへ値を設定
                 .Parameters("@chosa_nen").Value = CInt(uctChosaNen.Text)
                 .Parameters("@kanja_id").Value = uctKanjaId.Text
-                .Parameters("@eda_no").Value = CInt(BranchNumberInput.ucValue)
+                .Parameters("@eda_no").Value = CInt(ucnEdaNo.ucValue)
 
                 'SQL文の実行
                 If _comDatabase.pufnc_ExecuteNonQuery(ocmDB, "SDL結果削除", rtn) = False Then
@@ -338,11 +338,11 @@ Partial Public Class HyokaInputf03
                     ordDB.Read()
                     ' The suggested entry number is the highest number plus one. For example, rows
                     ' 1 and 3 give 4. A null is read as 0, giving 1.
-                    BranchNumberInput.Text = pvoComProc.pufnc_DBNullToZero(ordDB.Item("eda_no")) + 1
+                    ucnEdaNo.Text = pvoComProc.pufnc_DBNullToZero(ordDB.Item("eda_no")) + 1
                 Else
                     ' No group means this patient has no rows for this year, so numbering starts
                     ' at 1.
-                    BranchNumberInput.Text = 1
+                    ucnEdaNo.Text = 1
                 End If
 
             End With

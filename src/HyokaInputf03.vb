@@ -94,7 +94,7 @@ Partial Public Class HyokaInputf03
     ''' <summary>
     ''' With no initializer this starts at 0.
     ''' </summary>
-    Private _branchNo As Integer                    '起動時の枝番
+    Private pviEdaNo As Integer                    '起動時の枝番
 
     '自動処理関連
     Private pvsJiShori As String = ""               '自動処理スイッチ
@@ -134,7 +134,7 @@ Partial Public Class HyokaInputf03
     Friend WithEvents uctByomei As ShogaiHyoka.UserCtrl.RestrictedTextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents BranchNumberInput As ShogaiHyoka.UserCtrl.NumericTextBox
+    Friend WithEvents ucnEdaNo As ShogaiHyoka.UserCtrl.NumericTextBox
     ''' <summary>
     ''' The question buttons cmdQ010 to cmdQ110 are declared out of numeric order. Order of
     ''' declaration here says nothing about display or tab order.

@@ -389,15 +389,14 @@ PROC_EXIT:
                 .pChosaYmd = pvoChosaYmd
                 .pChosaNen = pviChosaNen
                 .pKanjaId = pvsKanjaId
-                ' This screen takes the branch number through BranchNo rather than pEdaNo.
-                .BranchNo = pviEdaNo
+                .pEdaNo = pviEdaNo
                 .ShowDialog()
                 pvsJiShori = .pJiShori
                 pvsShoriMode = .pShoriMode
                 pvoChosaYmd = .pChosaYmd
                 pviChosaNen = .pChosaNen
                 pvsKanjaId = .pKanjaId
-                pviEdaNo = .BranchNo
+                pviEdaNo = .pEdaNo
                 .pusub_End()
                 .Close()
                 .Dispose()

@@ -531,9 +531,7 @@ Public Class shogaiHyokaf01
             .pChosaYmd = pvoChosaYmd
             .pChosaNen = pviChosaNen
             .pKanjaId = pvsKanjaId
-            ' The SDL screen names the branch number BranchNo instead of pEdaNo, but it holds the
-            ' same value as pEdaNo on the other two screens.
-            .BranchNo = pviEdaNo
+            .pEdaNo = pviEdaNo
 
             .ShowDialog()
 
@@ -542,8 +540,7 @@ Public Class shogaiHyokaf01
             pvoChosaYmd = .pChosaYmd
             pviChosaNen = .pChosaNen
             pvsKanjaId = .pKanjaId
-            ' The branch number also comes back through BranchNo.
-            pviEdaNo = .BranchNo
+            pviEdaNo = .pEdaNo
 
             '---------- 終了処理 ----------
             .pusub_End()

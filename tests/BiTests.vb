@@ -85,7 +85,7 @@ Public Class BiTests
     Private Sub OpenRecord(ByVal f As HyokaInputf01, ByVal id As String, ByVal edaNo As Integer)
         f.uctChosaNen.Text = Year.ToString
         f.uctKanjaId.Text = id
-        f.EdaNumberInput.Text = edaNo.ToString
+        f.ucnEdaNo.Text = edaNo.ToString
         Click(f.cmdKanjaStart)
     End Sub
 
@@ -98,7 +98,7 @@ Public Class BiTests
         Dim messages = Run(f, Sub()
                                   Click(f.cmdKanjaIdSel)
                                   Click(f.cmdKanjaStart)
-                                  shown = f.EdaNumberInput.Text & " " & f.uctKanjaNm.Text & " " & f.StandardLabel1.Text & " " & f.StandardHighLabel1.Text
+                                  shown = f.ucnEdaNo.Text & " " & f.uctKanjaNm.Text & " " & f.StandardLabel1.Text & " " & f.StandardHighLabel1.Text
                                   f.uctByomei.Text = "脳梗塞" : f.uctShogaimei.Text = "片麻痺"
                                   Answer(f, "012010120120100")
                                   Tool(f, 9)
@@ -160,7 +160,7 @@ Public Class BiTests
         Run(f, Sub()
                    Tool(f, 3)
                    Click(f.cmdKanjaIdSel)
-                   picked = f.uctChosaNen.Text & " " & f.uctKanjaId.Text & " " & f.EdaNumberInput.Text
+                   picked = f.uctChosaNen.Text & " " & f.uctKanjaId.Text & " " & f.ucnEdaNo.Text
                    Click(f.cmdKanjaStart)
                    picked &= " " & f.QuestionLabelQ010.Text
                    Tool(f, 0)
@@ -202,7 +202,7 @@ Public Class BiTests
                    Tool(f, 2)
                    f.uctKanjaId.Text = "A00002"
                    Click(f.cmdKanjaStart)
-                   proposed = f.EdaNumberInput.Text
+                   proposed = f.ucnEdaNo.Text
                    Tool(f, 0)
                End Sub, {DialogResult.OK, DialogResult.Yes})
         Assert.Equal("2", proposed)
@@ -217,7 +217,7 @@ Public Class BiTests
         Dim messages = Run(f, Sub()
                                   f.uctKanjaId.Text = "A00001"
                                   Click(f.cmdKanjaStart)
-                                  proposed = f.EdaNumberInput.Text
+                                  proposed = f.ucnEdaNo.Text
                                   Answer(f, "012010120120100")
                                   Tool(f, 9)
                                   Tool(f, 0)

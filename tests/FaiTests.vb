@@ -75,7 +75,7 @@ Public Class FaiTests
         Dialogs.ClickToolButton(f.tbaMenu, mode)
         If mode <> 2 Then
             f.uctChosaNen.Text = year.ToString()
-            f.BranchNoInput.Text = eda.ToString()
+            f.ucnEdaNo.Text = eda.ToString()
         End If
         f.uctKanjaId.Text = id
         Press(f.cmdKanjaStart)
@@ -99,7 +99,7 @@ Public Class FaiTests
         Dim eda As String = ""
         Dim msgs As List(Of String) = Run(f, Sub(x)
                                                  Start(f, 2, "A001")
-                                                 eda = f.BranchNoInput.Text
+                                                 eda = f.ucnEdaNo.Text
                                                  Answer(f, 1, 2, 3, 0, 1, 2, 3, 0, 1, 2, 3, 0, 1, 2, 3)
                                                  f.uctByomei.Text = "脳出血"
                                                  Dialogs.ClickToolButton(f.tbaMenu, 9)
@@ -190,7 +190,7 @@ Public Class FaiTests
                    End If
                    Dialogs.ClickToolButton(f.tbaMenu, 3)
                    Press(f.cmdKanjaIdSel)
-                   picked = {f.uctChosaNen.Text, f.uctKanjaId.Text, f.BranchNoInput.Text}
+                   picked = {f.uctChosaNen.Text, f.uctKanjaId.Text, f.ucnEdaNo.Text}
                    Press(f.cmdKanjaStart)
                    total = f.lblPG.Text
                    Dialogs.ClickToolButton(f.tbaMenu, 0)
@@ -215,7 +215,7 @@ Public Class FaiTests
                                                         Press(f.cmdSdlIdo)
                                                     Else
                                                         Dim s As HyokaInputf03 = CType(x, HyokaInputf03)
-                                                        handed = {s.pChosaNen, s.pKanjaId, s.BranchNo}
+                                                        handed = {s.pChosaNen, s.pKanjaId, s.pEdaNo}
                                                         Dialogs.ClickToolButton(s.tbaMenu, 0)
                                                     End If
                                                 End Sub, DialogResult.Yes, DialogResult.OK, DialogResult.Yes)
@@ -238,11 +238,11 @@ Public Class FaiTests
         Dim f As HyokaInputf02 = Open("FAI", "ADD", "A001", 1)
         Dim handed As String = "", eda As String = ""
         Run(f, Sub(x)
-                   handed = f.uctKanjaId.Text & "-" & f.BranchNoInput.Text
+                   handed = f.uctKanjaId.Text & "-" & f.ucnEdaNo.Text
                    Dialogs.ClickToolButton(f.tbaMenu, 8)
                    f.uctKanjaId.Text = "B002"
                    Press(f.cmdKanjaStart)
-                   eda = f.BranchNoInput.Text
+                   eda = f.ucnEdaNo.Text
                    Dialogs.ClickToolButton(f.tbaMenu, 0)
                End Sub, DialogResult.Yes)
         Assert.Equal("A001-1", handed)
@@ -257,7 +257,7 @@ Public Class FaiTests
         Dim eda As String = ""
         Dim msgs As List(Of String) = Run(f, Sub(x)
                                                  Start(f, 2, "A001")
-                                                 eda = f.BranchNoInput.Text
+                                                 eda = f.ucnEdaNo.Text
                                                  Answer(f, Enumerable.Repeat(1, 15).ToArray())
                                                  Dialogs.ClickToolButton(f.tbaMenu, 9)
                                                  Dialogs.ClickToolButton(f.tbaMenu, 0)

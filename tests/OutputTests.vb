@@ -235,8 +235,7 @@ Public Class OutputTests
             End Sub,
             Sub(f)
                 Dim screen As Object = f
-                Dim branch As Integer = If(TypeOf f Is HyokaInputf03, screen.BranchNo, screen.pEdaNo)
-                opened.Add($"{f.Name} {screen.pShoriMode} {screen.pChosaNen}-{screen.pKanjaId}-{branch} {screen.pChosaYmd:yyyy/MM/dd}")
+                opened.Add($"{f.Name} {screen.pShoriMode} {screen.pChosaNen}-{screen.pKanjaId}-{screen.pEdaNo} {screen.pChosaYmd:yyyy/MM/dd}")
                 Dialogs.ClickToolButton(f.Controls.OfType(Of ToolBar).First(), 0)
             End Sub)
         Assert.Equal({"HyokaInputf01 SEL 2023-000001-1 2023/06/01", "HyokaInputf02 SEL 2023-000001-1 2023/06/02",

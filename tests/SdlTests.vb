@@ -32,7 +32,7 @@ Public Class SdlTests
         sdl.pChosaYmd = Now
         sdl.pChosaNen = If(kanjaId = "", 0, Year)
         sdl.pKanjaId = kanjaId
-        sdl.BranchNo = branch
+        sdl.pEdaNo = branch
         Using d As New Dialogs(Enumerable.Repeat(DialogResult.Yes, 9).ToArray())
             d.OnForm = Sub(f)
                            If f Is sdl Then
@@ -66,7 +66,7 @@ Public Class SdlTests
         Dialogs.ClickToolButton(s.tbaMenu, mode)
         If mode <> 2 Then s.uctChosaNen.Text = Year.ToString()
         s.uctKanjaId.Text = id
-        If mode <> 2 Then s.BranchNumberInput.Text = branch
+        If mode <> 2 Then s.ucnEdaNo.Text = branch
         s.cmdKanjaStart.PerformClick()
     End Sub
 
@@ -88,7 +88,7 @@ Public Class SdlTests
         Dim shown As String = ""
         Dim messages = RunSdl(Sub(s)
                                   Start(s, 2, "000001")
-                                  shown = s.BranchNumberInput.Text & " " & s.uctKanjaNm.Text & " " & s.StandardValue1Label.Text
+                                  shown = s.ucnEdaNo.Text & " " & s.uctKanjaNm.Text & " " & s.StandardValue1Label.Text
                                   Answer(s, 1, 2, 3, 4, 5, 1, 2, 3, 4, 5, 3)
                                   s.uctByomei.Text = "Stroke"
                                   Dialogs.ClickToolButton(s.tbaMenu, 9)
@@ -167,7 +167,7 @@ Public Class SdlTests
                    Dialogs.ClickToolButton(s.tbaMenu, 3)
                    s.cmdKanjaIdSel.PerformClick()
                    s.cmdKanjaStart.PerformClick()
-                   picked = String.Join(" ", s.uctChosaNen.Text, s.uctKanjaId.Text, s.BranchNumberInput.Text, s.uctKanjaNm.Text, s.lblPG.Text)
+                   picked = String.Join(" ", s.uctChosaNen.Text, s.uctKanjaId.Text, s.ucnEdaNo.Text, s.uctKanjaNm.Text, s.lblPG.Text)
                End Sub,
                other:=Sub(f)
                           Dim k = CType(f, KanjaSelf02)
@@ -183,10 +183,10 @@ Public Class SdlTests
     Public Sub NewEntryAfterAHandOverCountsTheNextBranchNumber()
         Dim branches As New List(Of String)
         RunSdl(Sub(s)
-                   branches.Add(s.BranchNumberInput.Text)
+                   branches.Add(s.ucnEdaNo.Text)
                    Dialogs.ClickToolButton(s.tbaMenu, 9)
                    Start(s, 2, "000001")
-                   branches.Add(s.BranchNumberInput.Text)
+                   branches.Add(s.ucnEdaNo.Text)
                End Sub, jiShori:="SDL", mode:="UPD", kanjaId:="000001", branch:=1)
         Assert.Equal({"1", "2"}, branches)
     End Sub
@@ -198,7 +198,7 @@ Public Class SdlTests
         Dim branch As String = ""
         Dim messages = RunSdl(Sub(s)
                                   Start(s, 2, "000001")
-                                  branch = s.BranchNumberInput.Text
+                                  branch = s.ucnEdaNo.Text
                                   Answer(s, 1, 2, 3, 4, 5, 1, 2, 3, 4, 5, 3)
                                   Dialogs.ClickToolButton(s.tbaMenu, 9)
                               End Sub)
