@@ -202,7 +202,6 @@ Public Class NumericTextBox
     ''' </summary>
     Private Sub NumericTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.TextChanged
         'CARETPOSの修復をするために必要
-        Dim l_SelectionStart As Integer = Me.SelectionStart
         Dim l_DigitsRight As Integer = System.Text.RegularExpressions.Regex.Matches(Me.Text.Substring(Me.SelectionStart), "[0-9]").Count
         Dim l_sStr As String = Me.Text
         Dim l_Chk_sStr As String = ""
@@ -229,8 +228,6 @@ Public Class NumericTextBox
 
             '数値チェック'
             If Not pvsub_MojiChk(l_Chk_sStr) Then
-                ' Each dropped character moves the caret back one.
-                l_SelectionStart = l_SelectionStart - 1
                 Continue For
             End If
 
@@ -243,10 +240,8 @@ Public Class NumericTextBox
             Else
                 '入力を受け付けない'
                 pvbChangeFlg = True
-                ' Reverts to the last accepted value, and the caret steps back over the rejected
-                ' key.
+                ' Reverts to the last accepted value.
                 Me.Text = String.Format("{0:" + pvsMask + "}", pvsOldValue)
-                l_SelectionStart = l_SelectionStart - 1
                 l_Ret_sStr = pvsOldValue
                 pvbChangeFlg = False
                 Exit For
@@ -295,17 +290,9 @@ Public Class NumericTextBox
             pvbChangeFlg = False
 
             'SelectionStart の設定'
-            l_SelectionStart = pvsub_CaretPos(l_Ret_sStr, l_DigitsRight)
-
-            '修正'　－１等の時
-            If l_SelectionStart < 0 Then
-                ' Keeps the caret from going below zero.
-                l_SelectionStart = 0
-            End If
-
             ' The caret keeps the same digits to its right, e.g. typing the fourth
             ' digit of "1234" at the end gives "1,234" with caret 5.
-            Me.SelectionStart = l_SelectionStart
+            Me.SelectionStart = pvsub_CaretPos(l_Ret_sStr, l_DigitsRight)
         End If
     End Sub
 
