@@ -128,10 +128,10 @@ Partial Public Class HyokaOutputf01
 
                 ' Text columns are wrapped in double quotes, while numeric columns such as eda_no,
                 ' chosa_nen and the scores are written bare.
-                str_out = """" & CStr(dRow(idx).Item("kanja_id") & "").Replace("""", """""") & """"
+                str_out = pvfnc_CsvText(dRow(idx).Item("kanja_id"))
                 str_out += "," & dRow(idx).Item("eda_no")
-                str_out += ",""" & CStr(dRow(idx).Item("kanja_nm") & "").Replace("""", """""") & """"
-                str_out += ",""" & CStr(dRow(idx).Item("seibetsu_nm") & "").Replace("""", """""") & """"
+                str_out += "," & pvfnc_CsvText(dRow(idx).Item("kanja_nm"))
+                str_out += "," & pvfnc_CsvText(dRow(idx).Item("seibetsu_nm"))
 
                 If IsDBNull(dRow(idx).Item("birth_ymd")) = False AndAlso _
                             IsDate(dRow(idx).Item("birth_ymd")) = True AndAlso _
@@ -144,8 +144,8 @@ Partial Public Class HyokaOutputf01
 
 
                 str_out += "," & dRow(idx).Item("chosa_nen")
-                str_out += ",""" & CStr(dRow(idx).Item("byomei") & "").Replace("""", """""") & """"
-                str_out += ",""" & CStr(dRow(idx).Item("shogaimei") & "").Replace("""", """""") & """"
+                str_out += "," & pvfnc_CsvText(dRow(idx).Item("byomei"))
+                str_out += "," & pvfnc_CsvText(dRow(idx).Item("shogaimei"))
 
                 'BI
                 If IsDBNull(dRow(idx).Item("bi_chosa_ymd")) = False AndAlso _
@@ -301,6 +301,11 @@ Partial Public Class HyokaOutputf01
             MsgBox("明細が選択されていません。", MsgBoxStyle.Critical, "エラーメッセージ")
             Return False
         End If
+    End Function
+
+    ' A text column: wrapped in double quotes, with each quote inside it doubled.
+    Private Function pvfnc_CsvText(ByVal poValue As Object) As String
+        Return """" & CStr(poValue & "").Replace("""", """""") & """"
     End Function
 
 End Class
