@@ -213,10 +213,10 @@ PROC_EXIT:
             ' Text at or over the width is cut to its leftmost piLength characters.
             pvfnc_StringCenter = pvfnc_StringCenter.Substring(0, piLength)
         Else
-            ' Both sides get Fix(gap / 2) spaces. Example: width 10, text "abc" gives 3 + 3
-            ' spaces, a 9-character result, so an odd gap leaves the result one short.
+            ' The left gets Fix(gap / 2) spaces and the right the rest. Example: width 10, text "abc"
+            ' gives 3 + 4 spaces, a 10-character result.
             pvfnc_StringCenter = pvfnc_StringCenter.PadLeft(CInt(pvfnc_StringCenter.Length + Fix((piLength - iLength) / 2)))
-            pvfnc_StringCenter = pvfnc_StringCenter.PadRight(CInt(pvfnc_StringCenter.Length + Fix((piLength - iLength) / 2)))
+            pvfnc_StringCenter = pvfnc_StringCenter.PadRight(piLength)
         End If
 
         Exit Function
